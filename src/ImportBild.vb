@@ -146,10 +146,10 @@ Friend Class ImportBild
             anzahl = DL.Dateien.SelectedItems.Count
             If anzahl = 0 Then
                 If deutsch Then
-                    Call WriteProt("Es wurden keine Bilder selektiert")
+                    PP("Es wurden keine Bilder selektiert", 0, "")
                     kom = "Es wurden keine Bilder selektiert!"
                 Else
-                    Call WriteProt("No pictures selected")
+                    PP("No pictures selected", 0, "")
                     kom = "No pictures selected!"
                 End If
                 MessageBox.Show(kom, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -160,10 +160,10 @@ Friend Class ImportBild
             ' limit of 100 is refused as a whole, not partly imported.
             If letztesbild + anzahl > CType(Rahmen.maxbildanzahl.Text, Double) Then
                 If deutsch Then
-                    Call WriteProt("Das Anfügen der Bilder wurde nicht ausgeführt")
+                    PP("Das Anfügen der Bilder wurde nicht ausgeführt", 0, "")
                     kom = "Es dürfen nicht mehr als " & Rahmen.maxbildanzahl.Text & " Bilder einbezogen werden"
                 Else
-                    Call WriteProt("Adding of the pictures was not explained")
+                    PP("Adding of the pictures was not explained", 0, "")
                     kom = "Any more then " & Rahmen.maxbildanzahl.Text & " pictures may not be included"
                 End If
                 MessageBox.Show(kom, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -205,7 +205,7 @@ Friend Class ImportBild
             Else
                 kom = anzahl & " times from " & Bildname(letztesbild + 1) & " inserted; Total count " & Rahmen.Dateien.Items.Count
             End If
-            Call WriteProt(kom)
+            PP(kom, 0, "")
             System.Threading.Thread.Sleep(1000)
         Catch ex As Exception
             Rahmen.DateienRefresh()
@@ -237,10 +237,10 @@ Friend Class ImportBild
             anzahl = DL.Dateien.SelectedItems.Count
             If anzahl = 0 Then
                 If deutsch Then
-                    Call WriteProt("Es wurden keine Bilder selektiert")
+                    PP("Es wurden keine Bilder selektiert", 0, "")
                     kom = "Es wurden keine Bilder selektiert!"
                 Else
-                    Call WriteProt("No pictures selected")
+                    PP("No pictures selected", 0, "")
                     kom = "No pictures selected!"
                 End If
                 MessageBox.Show(kom, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -250,9 +250,9 @@ Friend Class ImportBild
             ' sequence unchanged. The same holds at the other checks above the loops.
             If letztesbild + anzahl > CInt(Rahmen.maxbildanzahl.Text) Then
                 If deutsch Then
-                    Call WriteProt("Das Einfügen der Bilder wurde nicht ausgeführt")
+                    PP("Das Einfügen der Bilder wurde nicht ausgeführt", 0, "")
                 Else
-                    Call WriteProt("The insertion of the pictures was not explained")
+                    PP("The insertion of the pictures was not explained", 0, "")
                 End If
                 If deutsch Then
                     kom = "Es dürfen nicht mehr als " & Rahmen.maxbildanzahl.Text & " Bilder einbezogen werden." & vbNewLine &
@@ -330,7 +330,7 @@ Friend Class ImportBild
             Else
                 kom = anzahl & " times from " & Bildname(CShort(BildNr1.Text)) & " inserted; Total count " & Rahmen.Dateien.Items.Count
             End If
-            Call WriteProt(kom)
+            PP(kom, 0, "")
         Catch ex As Exception
             Rahmen.DateienRefresh()
             If deutsch Then
@@ -386,7 +386,7 @@ Friend Class ImportBild
             Else
                 kom = "Substitution " & anzeigename & " with " & altname
             End If
-            Call WriteProt(kom)
+            PP(kom, 0, "")
         Catch ex As Exception
             Rahmen.DateienRefresh()
             If deutsch Then
@@ -441,16 +441,16 @@ Friend Class ImportBild
         ' from one value.
         subkey.SetValue("ArchivDir", IIf(TreeUser_Arc, "*" & TreePath_Arc, TreePath_Arc))
         subkey.Close()
-        Hilfeform.Close()
+        Hilfe.Close()
     End Sub
 
     Private Sub HS1_Click() Handles HS1.Click
-        Hilfeform.Show()
+        Hilfe.Show()
     End Sub
 
     Private Sub ImportBild_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F1 Then
-            Hilfeform.Show()
+            Hilfe.Show()
         End If
     End Sub
 #End Region

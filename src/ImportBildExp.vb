@@ -209,7 +209,7 @@ Public Class ImportBildExp
         If VB.gefunden = False Then
             If deutsch Then Kom = VB.treepath & " wurde nicht gefunden" _
             Else Kom = VB.treepath & " not found"
-            WriteProt(Kom, 0, "")
+            PP(Kom, 0, "")
             exitok = False
             Close()
         End If
@@ -229,7 +229,7 @@ Public Class ImportBildExp
 
             If deutsch Then Kom = "Gewähltes Verzeichnis: " & VB.treepath & VB.SubNodeText _
             Else Kom = "Selected directory: " & VB.treepath & VB.SubNodeText
-            WriteProt(Kom, 0, "B")
+            PP(Kom, 0, "B")
 
             IMGPfad = VB.treepath
             IMGDir = New DirectoryInfo(VB.treepath)
@@ -279,7 +279,7 @@ Public Class ImportBildExp
             Else
                 If deutsch Then Kom = VB.treepath & " ohne Bilder" _
                 Else Kom = VB.treepath & " without pictures"
-                WriteProt(Kom, 0, "R")
+                PP(Kom, 0, "R")
                 Console.Beep(1000, 200)
                 Exit Sub
             End If
@@ -306,14 +306,14 @@ Public Class ImportBildExp
         If hdtv Then
             If z > 3.6864 Then
                 Console.Beep(1000, 200)
-                WriteProt("Die 'Obergrenze Megapixel' darf den Wert 3,6864 nicht überschreiten", 0, "R")
+                PP("Die 'Obergrenze Megapixel' darf den Wert 3,6864 nicht überschreiten", 0, "R")
                 ' Cancelling keeps focus in the field until a value within the limit is entered.
                 e.Cancel = True
             End If
         Else
             If z > 4.9152 Then
                 Console.Beep(1000, 200)
-                WriteProt("Die 'Obergrenze Megapixel' darf den Wert 4,9152 nicht überschreiten", 0, "R")
+                PP("Die 'Obergrenze Megapixel' darf den Wert 4,9152 nicht überschreiten", 0, "R")
                 e.Cancel = True
             End If
         End If
@@ -322,7 +322,7 @@ Public Class ImportBildExp
 
     ' Optionen aufrufen
     Private Sub MPar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MPar.Click
-        OptionenExp.Show()
+        Opt_Explorer.Show()
     End Sub
 
 
@@ -572,7 +572,7 @@ Public Class ImportBildExp
         Catch ex As Exception
             If deutsch Then Kom = "Fehler bei AttachImages " & CStr(W) & "   " & vbNewLine & ex.Message _
             Else Kom = "Error by AttachImages " & vbNewLine & ex.Message
-            WriteProt(Kom, 0, "")
+            PP(Kom, 0, "")
 
         End Try
 
@@ -645,7 +645,7 @@ gehraus:
         If ImageReady = False Then
             If deutsch Then Kom = "Bewegung zu schnell bei Image " & CStr(i + 1) _
             Else Kom = "Moving too fast by image " & CStr(i + 1)
-            WriteProt(Kom, 0, "")
+            PP(Kom, 0, "")
         End If
     End Function
 
@@ -710,7 +710,7 @@ gehraus:
                 Catch ex As Exception
                     If deutsch Then Kom = "Fehler im Worker bei Index " & CStr(datei) & vbNewLine & ex.Message _
                     Else Kom = "Error in worker by index " & CStr(datei) & vbNewLine & ex.Message
-                    WriteProt(Kom, 0, "")
+                    PP(Kom, 0, "")
                 End Try
             End If
             Application.DoEvents() 'ermöglicht das Abbrechen im Hintergrund
@@ -737,7 +737,7 @@ gehraus:
     Handles Worker.ProgressChanged
         Dim S As BGWState = CType(e.UserState, BGWState)
 
-        WriteProt("Worker " & S.Txt, 0, "")
+        PP("Worker " & S.Txt, 0, "")
     End Sub
 
 
@@ -825,7 +825,7 @@ gehraus:
         If Not e.Error Is Nothing Then
             MessageBox.Show(e.Error.Message)
         Else
-            WriteProt(CStr(e.UserState), 0, "")
+            PP(CStr(e.UserState), 0, "")
             Protokoll.Refresh()
         End If
     End Sub
@@ -1074,10 +1074,10 @@ gehraus:
             AZ = Me.Dateien.Items.Count
             If AZ = 0 Then
                 If deutsch Then
-                    WriteProt("Es wurden keine Bilder selektiert", 0, "")
+                    PP("Es wurden keine Bilder selektiert", 0, "")
                     Kom = "Es wurden keine Bilder selektiert!"
                 Else
-                    WriteProt("No pictures selected", 0, "")
+                    PP("No pictures selected", 0, "")
                     Kom = "No pictures selected!"
                 End If
 
@@ -1088,10 +1088,10 @@ gehraus:
             ANZ = Rahmen.Dateien.Items.Count
             If ANZ + AZ > CDbl(Rahmen.maxbildanzahl.Text) Then
                 If deutsch Then
-                    WriteProt("Das Anfügen der Bilder wurde nicht ausgeführt", 0, "")
+                    PP("Das Anfügen der Bilder wurde nicht ausgeführt", 0, "")
                     Kom = "Es dürfen nicht mehr als " & Rahmen.maxbildanzahl.Text & " Bilder einbezogen werden"
                 Else
-                    WriteProt("Adding of the pictures was not explained", 0, "")
+                    PP("Adding of the pictures was not explained", 0, "")
                     Kom = "Any more then " & Rahmen.maxbildanzahl.Text & " pictures may not be included"
                 End If
                 MessageBox.Show(Kom, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -1125,7 +1125,7 @@ gehraus:
 
             If deutsch Then Kom = CStr(AZ) & " mal ab " & Tools.Bildname(ANZ + 1) & " eingefügt; Gesamtanzahl " & CStr(Rahmen.Dateien.Items.Count) _
             Else Kom = CStr(AZ) & " times from " & Tools.Bildname(ANZ + 1) & " inserted; Total count " & CStr(Rahmen.Dateien.Items.Count)
-            WriteProt(Kom, 0, "")
+            PP(Kom, 0, "")
         Catch ex As Exception
             Rahmen.DateienRefresh()
             If deutsch Then Kom = "Fehler beim Kopieren" & vbNewLine & ex.Message _
@@ -1154,10 +1154,10 @@ gehraus:
             ' wird auf OK geprüft bei Button-Betätigung
             If AZ = 0 Then
                 If deutsch Then
-                    WriteProt("Es wurden keine Bilder selektiert", 0, "")
+                    PP("Es wurden keine Bilder selektiert", 0, "")
                     Kom = "Es wurden keine Bilder selektiert!"
                 Else
-                    WriteProt("No pictures selected", 0, "")
+                    PP("No pictures selected", 0, "")
                     Kom = "No pictures selected!"
                 End If
                 MessageBox.Show(Kom, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -1167,9 +1167,9 @@ gehraus:
             ' überfluss testen
             If AN + AZ > CInt(Rahmen.maxbildanzahl.Text) Then
                 If deutsch Then
-                    WriteProt("Das Einfügen der Bilder wurde nicht ausgeführt", 0, "")
+                    PP("Das Einfügen der Bilder wurde nicht ausgeführt", 0, "")
                 Else
-                    WriteProt("The insertion of the pictures was not explained", 0, "")
+                    PP("The insertion of the pictures was not explained", 0, "")
                 End If
                 If deutsch Then
                     Kom = "Es dürfen nicht mehr als " & Rahmen.maxbildanzahl.Text & " Bilder einbezogen werden." & vbNewLine & _
@@ -1234,7 +1234,7 @@ gehraus:
             If deutsch Then Kom = CStr(AZ) & " mal ab " & Tools.Bildname(CShort(BildNr1.Text)) & " eingefügt; Gesamtanzahl " & CStr(Rahmen.Dateien.Items.Count) _
             Else Kom = CStr(AZ) & " times from " & Tools.Bildname(CShort(BildNr1.Text)) & " inserted; Total count " & CStr(Rahmen.Dateien.Items.Count)
 
-            WriteProt(Kom, 0, "")
+            PP(Kom, 0, "")
         Catch ex As Exception
             Rahmen.DateienRefresh()
             If deutsch Then Kom = "Fehler beim Einfügen" & vbNewLine & ex.Message _
@@ -1279,7 +1279,7 @@ gehraus:
             If deutsch Then Kom = "Ersetzen " & bildname & " durch " & altname _
             Else Kom = "Substitution " & bildname & " with " & altname
             ' *** Neu: Protokollierung der Aktion ***
-            WriteProt(Kom, 0, "")
+            PP(Kom, 0, "")
         Catch ex As Exception
             Rahmen.DateienRefresh()
             If deutsch Then Kom = "Fehler beim Kopieren" & vbNewLine & ex.Message _

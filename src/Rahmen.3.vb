@@ -508,15 +508,15 @@ Partial Friend Class Rahmen
             If hdtv Then Bild.zeigcut = True
             Bild.Image = VorschauBild(Bild)
             Bild.Invalidate()
-            ' bnr is one-based, unlike SelectedIndex. Bildname, ImportBildLst and Explorer all
+            ' bnr is one-based, unlike SelectedIndex. Bildname, ImportBild and Explorer all
             ' take one-based picture numbers.
             bnr = Dateien.SelectedIndex + 1
             If showtest Then PP("Positionierung auf Zeile " & bnr, 0, "")
             ZeigeZusätze()
             BearbeitenJa()
             Zusätze.Text = zusätzek & Bildname(bnr)
-            ImportBildLst.BildNr1.Text = bnr
-            ImportBildLst.BildNr2.Text = bnr
+            ImportBild.BildNr1.Text = bnr
+            ImportBild.BildNr2.Text = bnr
             ZeichneAllRectsBild()
             ' BM1 is refreshed only when the first picture in the list is selected.
             If Dateien.SelectedIndex = 0 Then BM1 = b2.Clone
