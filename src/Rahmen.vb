@@ -254,8 +254,8 @@ Inherits System.Windows.Forms.Form
   Private PBH As Integer
   Private pbxm As Single
 
-  Private TB1TextDE As String
-  Private TB1TextEN As String
+  Friend TB1TextDE As String
+  Friend TB1TextEN As String
   Private TB2TextDE As String
   Private TB2TextEN As String
 

@@ -1,0 +1,3 @@
+Public Class AlleTips
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Farbauswahl
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Freischaltung
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Hilfe
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Opt_Explorer
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class ProgrammInfo
+    Inherits Form
+End Class

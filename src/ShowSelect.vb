@@ -1,0 +1,3 @@
+Public Class ShowSelect
+    Inherits Form
+End Class
