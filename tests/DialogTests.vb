@@ -1,0 +1,45 @@
+''' <summary>The jobs of the dialogs, run without showing them modally.</summary>
+Public Class DialogTests
+
+    <Fact>
+    Public Sub ShowNewLegtShowOrdnerAnUndMeldetIhnRahmen()
+        Dim neu As String = Path.Combine(NeuerOrdner(), "meine_show")
+        exitok = False : neueshow = False : PathShow = "C:\" : ShowDir = "" : GroupShow = "Tree"
+        Using f As New ShowNew
+            f.Ordner.Text = neu & "\"
+            f.Format1.Checked = True
+            Assert.Empty(OhneMeldungen(Sub() Assert.True(f.Übernehmen())))
+        End Using
+        For Each u As String In {"pictures", "animations", "sounds", "fscommand"}
+            Assert.True(Directory.Exists(Path.Combine(neu, u)), u)
+        Next
+        Assert.Equal(BSlash(neu), ShowDir)
+        Assert.Equal(ShowDir, PathShow)
+        Assert.True(ShowDirOk(ShowDir))
+        Assert.Equal("Drive", GroupShow)
+        Assert.True(neueshow)
+        Assert.True(exitok)
+    End Sub
+
+    <Fact>
+    Public Sub ShowNewLehntLeerenNamenUndVorhandenenOrdnerAb()
+        Dim vorhanden As String = NeuerOrdner()
+        exitok = False : neueshow = False : PathShow = "alt"
+        Using f As New ShowNew
+            For Each eingabe As String In {"", "  ", vorhanden, vorhanden & "\", "relativ"}
+                f.Ordner.Text = eingabe
+                Dim meldungen As List(Of String) = OhneMeldungen(Sub() Assert.False(f.Übernehmen()))
+                Assert.Single(meldungen)
+                Assert.False(f.IsDisposed)          ' der Dialog bleibt offen
+            Next
+            exitok = True
+            f.Verwerfen()
+        End Using
+        Assert.False(exitok)
+        Assert.False(neueshow)
+        Assert.Equal("alt", PathShow)
+        Assert.Empty(Directory.GetFileSystemEntries(vorhanden))
+        Assert.False(Directory.Exists("relativ"))
+    End Sub
+
+End Class
