@@ -42,4 +42,32 @@ Public Class DialogTests
         Assert.False(Directory.Exists("relativ"))
     End Sub
 
+    <Fact>
+    Public Sub HilfeZeigtDasKapitelVonHilfecodeUndFolgtIhm()
+        deutsch = True
+        hilfecode = "7.1.2."
+        Dim h As New Hilfe
+        Try
+            ' Load platziert das Fenster am Hauptfenster; dessen Meldungen sind hier ohne Belang.
+            OhneMeldungen(Sub() h.Show())
+            Assert.Equal("Hilfe - Bildimport aus Explorer", h.Text)
+            hilfecode = "7.1."
+            h.Show()
+            Assert.Equal("Hilfe - Bildimport", h.Text)
+            Assert.Contains("Zeilensprung", h.Inhalt.Text)
+            deutsch = False
+            hilfecode = "0."
+            h.Show()
+            Assert.Equal("Help - The main window", h.Text)
+            ' Ein Code ohne eigenes Kapitel zeigt das übergeordnete.
+            hilfecode = "7.1.9."
+            h.Show()
+            Assert.Equal("Help - Picture import", h.Text)
+        Finally
+            h.Close()
+            deutsch = True
+            hilfecode = "0."
+        End Try
+    End Sub
+
 End Class
