@@ -1,3 +1,5 @@
+Imports Microsoft.Win32
+
 ''' <summary>The jobs of the dialogs, run without showing them modally.</summary>
 Public Class DialogTests
 
@@ -41,6 +43,29 @@ Public Class DialogTests
         Assert.Empty(Directory.GetFileSystemEntries(vorhanden))
         Assert.False(Directory.Exists("relativ"))
     End Sub
+
+    <Fact>
+    Public Sub FreischaltungLehntJedenCodeAbUndLaesstLizenzStehen()
+        If rkey Is Nothing Then rkey = Registry.CurrentUser
+        rkey.CreateSubKey("Software\Lorvoria").Close()
+        Dim vorher() As Object = Lizenzwerte()
+        LIZVAR = "L" : LIZWEB = "F"
+        Using f As New Freischaltung
+            For Each code As String In {"", "1234-5678-9012", "T", "StudioDS=T", New String("9"c, 64)}
+                f.Code.Text = code
+                Assert.Single(OhneMeldungen(Sub() f.CodePrüfen()))
+            Next
+        End Using
+        Assert.Equal(vorher, Lizenzwerte())
+        Assert.Equal("L", LIZVAR)
+        Assert.Equal("F", LIZWEB)
+    End Sub
+
+    Private Function Lizenzwerte() As Object()
+        Using k As RegistryKey = rkey.OpenSubKey("Software\Lorvoria")
+            Return {k.GetValue("StudioDS"), k.GetValue("StudioW")}
+        End Using
+    End Function
 
     <Fact>
     Public Sub HilfeZeigtDasKapitelVonHilfecodeUndFolgtIhm()
