@@ -75,7 +75,7 @@ Public Class Explorer
     Private NormalPath As String
     Private iFirst As Integer
     Private iLast As Integer
-    Private iFirstM As Integer
+    Private iFirstM As Integer = -99999
     Private iLastM As Integer
     Private IDSum As Integer
     Private yMove As Integer
@@ -399,6 +399,7 @@ Public Class Explorer
         ' AnzImg.
         ReDim IMGA(0 To AnzImg - 1)
         ReDim IMGMark(0 To AnzImg - 1)
+        iFirstM = -99999
         iWork = 0
     End Sub
 
@@ -1037,8 +1038,8 @@ Fuellen_jetzt:
     Private Sub MarkiereKomplex(ByVal Z As Zelle)
         Try
             If Not (FlagShft And FlagCtrl) Then
-                If FlagShft And iFirst = -99999 Then
-                    If iFirst = -99999 Then
+                If FlagShft And iFirstM = -99999 Then
+                    If iFirstM = -99999 Then
                         If deutsch Then
                             Kom = "Die Shift-Taste nur nach vorheriger einzelner Markierung wirksam!"
                         Else
@@ -1057,7 +1058,7 @@ Fuellen_jetzt:
                     For i = 0 To AnzImg - 1
                         IMGMark(i) = False                              ' True/False
                     Next
-                    For i = 0 To Zellen - 1
+                    For i = iFirst To iLast
                         If i >= 0 And i <= AnzImg - 1 Then
                             DeMarkOne(ZvonI(i))
                         Else
@@ -1099,13 +1100,13 @@ Fuellen_jetzt:
                             iFirstM = IX
                         End If
                         AnzahlMark = iLastM - iFirstM + 1
-                        For j = iFirstM To iLastM
-                            IMGMark(j) = True
+                        For j = 0 To AnzImg - 1
+                            IMGMark(j) = j >= iFirstM And j <= iLastM
                             ' Only cells in the shown range are recoloured. Other marks live in
                             ' IMGMark, and ShiftLine applies them when it recycles a cell.
                             If j >= iFirst And j <= iLast Then
                                 Z = ZvonI(j)
-                                MarkOne(Z)
+                                If IMGMark(j) Then MarkOne(Z) Else DeMarkOne(Z)
                             End If
                         Next
                     End If
@@ -1442,9 +1443,9 @@ Fuellen_jetzt:
 
 
             If deutsch Then
-                Kom = Anz & " mal ab " & Bildname(CShort(BildNr1.Text)) & " eingefügt; Gesamtanzahl " & Rahmen.Dateien.Items.Count
+                Kom = Anz & " mal ab " & Bildname(CShort(BildNr1.Text) + 1) & " eingefügt; Gesamtanzahl " & Rahmen.Dateien.Items.Count
             Else
-                Kom = Anz & " times from " & Bildname(CShort(BildNr1.Text)) & " inserted; Total count " & Rahmen.Dateien.Items.Count
+                Kom = Anz & " times from " & Bildname(CShort(BildNr1.Text) + 1) & " inserted; Total count " & Rahmen.Dateien.Items.Count
             End If
             PP(Kom, 0, "")
 

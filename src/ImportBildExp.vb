@@ -463,7 +463,7 @@ Public Class ImportBildExp
             ' abhängig von Panelgröße die Anzahl der Spalten  und Zeilen ermitteln
             ' R1:
             ' rechnen auf Basis der Bildschirmmitte (Existenz der Menüzeile vorausgesetzt???)
-            Spalten = CInt(IIf(Ex.Width < WZelle, 1, Ex.Width / WZelle)) 'Solldaten Sichtbarkeit
+            Spalten = CInt(IIf(Ex.Width < WZelle, 1, Ex.Width \ WZelle)) 'Solldaten Sichtbarkeit
             HeiExp = Ex.Height 'Bereinigung wenn eingefügt wurde
             ' Example: 23 images in 4 columns give ZeiAll 6 and Rest 1, one free cell at the end
             ' of the last row. The outer Mod makes Rest 0 when the last row is full, e.g. 24
@@ -894,6 +894,8 @@ gehraus:
             pz = CType(CType(sender, Label).Parent, Zelle)
         End If
 
+        If s.Name = "Zelle" Then pz = CType(sender, Zelle)
+
         Markierung(pz)
     End Sub
 
@@ -1231,8 +1233,8 @@ gehraus:
                 .MenuArrayFüllen()
                 .SprungListeFromBA()
             End With
-            If deutsch Then Kom = CStr(AZ) & " mal ab " & Tools.Bildname(CShort(BildNr1.Text)) & " eingefügt; Gesamtanzahl " & CStr(Rahmen.Dateien.Items.Count) _
-            Else Kom = CStr(AZ) & " times from " & Tools.Bildname(CShort(BildNr1.Text)) & " inserted; Total count " & CStr(Rahmen.Dateien.Items.Count)
+            If deutsch Then Kom = CStr(AZ) & " mal ab " & Tools.Bildname(CShort(BildNr1.Text) + 1) & " eingefügt; Gesamtanzahl " & CStr(Rahmen.Dateien.Items.Count) _
+            Else Kom = CStr(AZ) & " times from " & Tools.Bildname(CShort(BildNr1.Text) + 1) & " inserted; Total count " & CStr(Rahmen.Dateien.Items.Count)
 
             PP(Kom, 0, "")
         Catch ex As Exception

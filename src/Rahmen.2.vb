@@ -5,7 +5,7 @@ Imports System.ComponentModel
 Partial Friend Class Rahmen
     Inherits System.Windows.Forms.Form
 
-    Private Sub Rahmen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Rahmen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Wird erst nach vollständigem Laden des Formulars aufgerufen.
         Try
             Init()
@@ -269,7 +269,7 @@ Partial Friend Class Rahmen
     ''' Shown runs after Load, so the log window and the modal welcome dialog open over an already
     ''' visible main window.
     ''' </summary>
-    Private Sub Rahmen_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Rahmen_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Try
             Protokoll.Show()
             WillkommenDg()

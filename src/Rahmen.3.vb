@@ -479,7 +479,7 @@ Partial Friend Class Rahmen
 
     '------------------------------------ Sub bei Bilderliste Index Changed ------------------------------------------------
 
-    Private Sub Dateien_SelectedIndexChanged()
+    Private Sub Dateien_SelectedIndexChanged() Handles Dateien.SelectedIndexChanged
         Bildwechsel()
     End Sub
 
@@ -556,11 +556,11 @@ Partial Friend Class Rahmen
 
     '-------------------- Register GroupBox "CheckTitel / Titelposition" -----------------------
 
-    Private Sub CheckTitel_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckTitel_CheckedChanged(sender As Object, e As EventArgs) Handles CheckTitel.CheckedChanged
         ZeichneRectTitelPB1()
     End Sub
 
-    Private Sub PB1Changed()
+    Private Sub PB1Changed() Handles PB1.zusrectChanged
         ' The flag is set before the numeric fields change, so PosTitelChanged skips the redraw.
         ' Otherwise the dragged rectangle would be snapped back to a position rebuilt from the
         ' rounded percentages.
@@ -578,17 +578,17 @@ Partial Friend Class Rahmen
         PosY1.Value = Y
     End Sub
 
-    Private Sub Pos1_GotFocus(sender As Object, e As EventArgs)
+    Private Sub Pos1_GotFocus(sender As Object, e As EventArgs) Handles PosX1.GotFocus, PosY1.GotFocus
         ' Clearing the flag when the numeric fields get focus (or PB1 loses it) lets typed values
         ' redraw the rectangle again.
         mousechanged = False
     End Sub
 
-    Private Sub PB1_LostFocus(sender As Object, e As EventArgs)
+    Private Sub PB1_LostFocus(sender As Object, e As EventArgs) Handles PB1.LostFocus
         mousechanged = False
     End Sub
 
-    Private Sub PosTitelChanged(sender As Object, e As EventArgs)
+    Private Sub PosTitelChanged(sender As Object, e As EventArgs) Handles PosX1.ValueChanged, PosY1.ValueChanged
         If Not mousechanged Then ZeichneRectTitelPB1()
     End Sub
 
@@ -613,7 +613,7 @@ Partial Friend Class Rahmen
 
     '------------------------- Menü-Optionen RadioButton -------------------------
 
-    Private Sub OptionM1M2_Click(sender As Object, e As EventArgs)
+    Private Sub OptionM1M2_Click(sender As Object, e As EventArgs) Handles OptionM1.Click, OptionM2.Click
         Dim rb As RadioButton = DirectCast(sender, RadioButton)
         ' Clicking a button that is already checked switches to the other layout. Moving to one
         ' column always goes through MenüGeeignet and is refused when it returns False; moving to
@@ -668,15 +668,15 @@ Partial Friend Class Rahmen
 
     '-------------------- Register GroupBox "CheckMenu / MenuePosition" -----------------------
 
-    Private Sub CheckMenu_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckMenu_CheckedChanged(sender As Object, e As EventArgs) Handles CheckMenu.CheckedChanged
         ZeichneRectMenuPB2()
     End Sub
 
-    Private Sub OptionM1_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub OptionM1_CheckedChanged(sender As Object, e As EventArgs) Handles OptionM1.CheckedChanged
         ZeichneRectMenuPB2()
     End Sub
 
-    Private Sub PB2Changed()
+    Private Sub PB2Changed() Handles PB2.zusrectChanged
         ' The same mechanism as PB1Changed, for the menu area: the flag suppresses the redraw in
         ' PositionMenuChanged while the mouse sets the fields.
         mousechanged = True
@@ -691,15 +691,15 @@ Partial Friend Class Rahmen
         PosY2.Value = Y
     End Sub
 
-    Private Sub Pos2_GotFocus(sender As Object, e As EventArgs)
+    Private Sub Pos2_GotFocus(sender As Object, e As EventArgs) Handles PosX2.GotFocus, PosY2.GotFocus
         mousechanged = False
     End Sub
 
-    Private Sub PB2_LostFocus(sender As Object, e As EventArgs)
+    Private Sub PB2_LostFocus(sender As Object, e As EventArgs) Handles PB2.LostFocus
         mousechanged = False
     End Sub
 
-    Private Sub PositionMenuChanged(sender As Object, e As EventArgs)
+    Private Sub PositionMenuChanged(sender As Object, e As EventArgs) Handles PosX2.ValueChanged, PosY2.ValueChanged
         If Not mousechanged Then ZeichneRectMenuPB2()
     End Sub
 

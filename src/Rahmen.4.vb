@@ -21,7 +21,7 @@ Partial Class Rahmen
     ''' Tab 0 redraws all areas on the picture. Tab 1 renders the title and menu previews into PB1
     ''' and PB2 before marking their areas.
     ''' </summary>
-    Private Sub Register_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Register_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Register.SelectedIndexChanged
         Dim tab As TabControl = sender
         If tab.SelectedIndex = 0 Then
             ZeichneAllRectsBild()

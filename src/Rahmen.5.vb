@@ -172,7 +172,7 @@ Partial Friend Class Rahmen
 
         End Try
     End Function
-    Public Sub NeueBildShow()
+    Public Sub NeueBildShow() Handles m_NeueBildShow.Click
         If deutsch Then Kom = "Die Funktion 'Neue Bildshow' wurde gewählt" Else Kom = "The function 'New picture show' selected"
         PP(Kom, 1, "B")
         ' Ausgeben runs before the current show is replaced, while bearbeitet still refers to it.
@@ -205,7 +205,7 @@ Partial Friend Class Rahmen
         End If
     End Sub
 
-    Public Sub WählenBildShow()
+    Public Sub WählenBildShow() Handles m_WählenBildShow.Click
         If deutsch Then Kom = "Die Function 'Bildshow wählen' wurde gewählt" Else Kom = "The function 'Select picture show' selected"
         PP(Kom, 1, "B")
         If bearbeitet Then Ausgeben()
@@ -232,7 +232,7 @@ Partial Friend Class Rahmen
             WillkommenDg()
         End If
     End Sub
-    Public Sub AktuelleBildshow()
+    Public Sub AktuelleBildshow() Handles m_AktuelleBildShow.Click
         If deutsch Then Kom = "Die Funktion 'Aktuelle Bildshow' wurde gewählt" Else Kom = "The function 'Current picture show' selected"
         PP(Kom, 1, "B")
         If bearbeitet Then Ausgeben()
@@ -256,7 +256,7 @@ Partial Friend Class Rahmen
         End If
     End Sub
 
-    Public Sub BeispielWählen()
+    Public Sub BeispielWählen() Handles m_BeispielWählen.Click
         If deutsch Then Kom = "Die Funktion  'Beispiel wählen' wurde gewählt" Else Kom = "The function 'Example picture Show' selected"
         PP(Kom, 1, "B")
         If bearbeitet Then Ausgeben()
@@ -283,7 +283,7 @@ Partial Friend Class Rahmen
         End If
     End Sub
 
-    Public Sub m_AndereShow_Click()
+    Public Sub m_AndereShow_Click() Handles m_AndereShow.Click
         WillkommenDg()
     End Sub
 

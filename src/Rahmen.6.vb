@@ -70,6 +70,7 @@ Partial Friend Class Rahmen
             haltezeit.Text = "4"
             sprache = "0"
             showprot = "N"
+            prgversion = PROGVERSION
             gauswahl = ""
             zgef = 0
             zfeh = 0

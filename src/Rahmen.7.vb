@@ -14,7 +14,7 @@ Partial Friend Class Rahmen
 
     ' *** Menüarray füllen etc. ***
 
-    Public Sub m_Sprache_Click()
+    Public Sub m_Sprache_Click() Handles m_Sprache_0.Click, m_Sprache_1.Click
 
         m_Sprache_0.Checked = Not m_Sprache_0.Checked
         ' m_Sprache_1 always takes the opposite of m_Sprache_0, so each click toggles between the
@@ -62,7 +62,7 @@ Partial Friend Class Rahmen
     End Sub
 
 
-    Public Sub m_Format_Click()
+    Public Sub m_Format_Click() Handles m_Format_0.Click, m_Format_1.Click
         Try
             ' HDTV is refused while OptionD1 is checked. Exit Sub comes before the toggle below,
             ' so both format checks and hdtv stay unchanged.
@@ -246,7 +246,7 @@ Partial Friend Class Rahmen
         Next
     End Sub
 
-    Private Sub m_DateinamenPrüfen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub m_DateinamenPrüfen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_DateinamenPrüfen.Click
         ' Checked is taken as the state just chosen. "J" or "N" is kept both in CheckFileName and
         ' in the registry.
         If m_DateinamenPrüfen.Checked Then
@@ -276,7 +276,7 @@ Partial Friend Class Rahmen
         End If
     End Sub
 
-    Private Sub m_DateinamenNachträglichPrüfen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub m_DateinamenNachträglichPrüfen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_DateinamenNachträglichPrüfen.Click
         Dim fe As String = ""
         If m_DateinamenPrüfen.Checked = False Then
             If deutsch Then
@@ -337,7 +337,7 @@ Partial Friend Class Rahmen
         End If
     End Sub
 
-    Public Sub m_Lizenz_Click()
+    Public Sub m_Lizenz_Click() Handles m_Lizenz.Click, Freischalten.Click
         ' The main form is disabled while the modal dialog is open and enabled again after it
         ' closes.
         Me.Enabled = False
@@ -345,7 +345,7 @@ Partial Friend Class Rahmen
         Me.Enabled = True
     End Sub
 
-    Public Sub m_Hilfe_Click()
+    Public Sub m_Hilfe_Click() Handles m_Hilfe.Click, HS1.Click
         Hilfe.Show()
         ' Setting TopMost and clearing it again brings Help to the front without keeping it above
         ' other windows.
@@ -353,24 +353,24 @@ Partial Friend Class Rahmen
         Hilfe.TopMost = False
     End Sub
 
-    Private Sub m_Tips_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub m_Tips_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_Tips.Click
         Me.Enabled = False
         zeigealletips = False
         AlleTips.ShowDialog()
         Me.Enabled = True
     End Sub
 
-    Public Sub m_Info_Click()
+    Public Sub m_Info_Click() Handles m_Info.Click
         Me.Enabled = False
         ProgrammInfo.ShowDialog()
         Me.Enabled = True
     End Sub
-    Private Sub m_FotoAnpassen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub m_FotoAnpassen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_FotoAnpassen.Click
         FotoAnpassen.ShowDialog()
         Bildwechsel()
     End Sub
 
-    Private Sub m_ZusätzeMove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub m_ZusätzeMove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_ZusätzeCopy.Click
         ' Additions can be taken from exactly one selected picture only.
         If Dateien.SelectedItems.Count <> 1 Then
             If deutsch Then
@@ -383,7 +383,7 @@ Partial Friend Class Rahmen
             ZusätzeCopy.ShowDialog()
         End If
     End Sub
-    Public Sub m_Gliederung_Click()
+    Public Sub m_Gliederung_Click() Handles m_Gliederung.Click
         Register.SelectedIndex = 2
     End Sub
 
