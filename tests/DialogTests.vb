@@ -73,8 +73,7 @@ Public Class DialogTests
         hilfecode = "7.1.2."
         Dim h As New Hilfe
         Try
-            ' Load platziert das Fenster am Hauptfenster; dessen Meldungen sind hier ohne Belang.
-            OhneMeldungen(Sub() h.Show())
+            Assert.Empty(OhneMeldungen(Sub() h.Show()))
             Assert.Equal("Hilfe - Bildimport aus Explorer", h.Text)
             hilfecode = "7.1."
             h.Show()
@@ -92,6 +91,27 @@ Public Class DialogTests
             h.Close()
             deutsch = True
             hilfecode = "0."
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AlleTipsZeigtDieTipsDerAktuellenSprache()
+        Dim r As Rahmen = LORVORIA.My.MyProject.Forms.Rahmen
+        r.TB1TextDE = "Tip eins"
+        r.TB1TextEN = ""
+        Dim t As New AlleTips
+        Try
+            deutsch = True
+            Assert.Empty(OhneMeldungen(Sub() t.Show()))
+            Assert.Equal("Tip eins", t.Tips.Text)
+            t.Hide()
+            deutsch = False
+            t.Show()
+            Assert.DoesNotContain("Tip eins", t.Tips.Text)
+            Assert.NotEqual("", t.Tips.Text)
+        Finally
+            t.Close()
+            deutsch = True
         End Try
     End Sub
 
