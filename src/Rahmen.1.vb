@@ -308,15 +308,12 @@ Partial Friend Class Rahmen
     End Sub
 
     ''' <summary>What the user types into the menu line or subtitle belongs to the selected picture.</summary>
-    Private Sub P_Text_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles P_Menuline.TextChanged, P_Untertitel.TextChanged
-        Dim t As TextBox = sender
-        ' Text set by ZeigeZusätze is not Modified.
-        If Not t.Modified Then Exit Sub
-        If t Is P_Menuline Then
-            BA(bnr, 1) = t.Text
+    Private Sub P_Text_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles P_Menuline.KeyUp, P_Untertitel.KeyUp
+        If sender Is P_Menuline Then
+            BA(bnr, 1) = P_Menuline.Text
             MenuArrayFüllen()
         Else
-            BA(bnr, 2) = t.Text
+            BA(bnr, 2) = P_Untertitel.Text
             ZeichneAllRectsBild()
         End If
     End Sub
@@ -327,6 +324,17 @@ Partial Friend Class Rahmen
         If Not (P_Vpos.ContainsFocus Or Application.OpenForms.OfType(Of FotoAnpassen).Any) Then Exit Sub
         BA(bnr, 14) = CStr(P_Vpos.Value)
         ZeichneAllRectsBild()
+    End Sub
+
+    ''' <summary>
+    ''' Einlesen and ZeigeZusätze set these fields as Text; Mono, unlike .NET, does not carry such
+    ''' a Text into Value, which the drawing and Ausgeben read.
+    ''' </summary>
+    Private Sub Zahl_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles P_Vpos.TextChanged, PosX1.TextChanged, PosY1.TextChanged
+        Dim n As NumericUpDown = sender
+        If Not IsNumeric(n.Text) Then Exit Sub
+        Dim v As Decimal = Math.Max(n.Minimum, Math.Min(n.Maximum, CDec(n.Text)))
+        If n.Value <> v Then n.Value = v
     End Sub
 
 #End Region

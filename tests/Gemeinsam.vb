@@ -22,12 +22,13 @@ Friend Module Gemeinsam
 End Module
 
 ''' <summary>
-''' Runs aktion on this thread and closes every message box it shows (a modal box would block the
-''' test for ever). Returns the texts of the closed boxes.
+''' Runs aktion on this thread while a timer answers the modal windows it opens (a modal window
+''' would block the test for ever): message boxes are closed and their texts returned; any other
+''' modal form is handed to dialog, which fills and closes it (without one it is closed).
 ''' </summary>
 Friend Module Meldungen
 
-    Friend Function OhneMeldungen(ByVal aktion As Action) As List(Of String)
+    Friend Function OhneMeldungen(ByVal aktion As Action, Optional ByVal dialog As Action(Of Form) = Nothing) As List(Of String)
         Dim texte As New List(Of String)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
@@ -37,6 +38,8 @@ Friend Module Meldungen
                                        Dim felder = f.GetType.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                                        texte.Add(String.Join(" ", felder.Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
                                        f.Close()
+                                   ElseIf f.Modal And f.Visible Then
+                                       If dialog Is Nothing Then f.Close() Else dialog(f)
                                    End If
                                Next
                            End Sub
@@ -48,6 +51,41 @@ Friend Module Meldungen
             t.Dispose()
         End Try
         Return texte
+    End Function
+
+End Module
+
+''' <summary>The main window as the program starts it, and shows copied for a test.</summary>
+Friend Module Hauptfenster
+
+    Friend Function R() As Rahmen
+        Return LORVORIA.My.MyProject.Forms.Rahmen
+    End Function
+
+    ''' <summary>Shows the main window once; the welcome dialog is closed without a choice.</summary>
+    Friend Function Gestartet() As Rahmen
+        If Not R.Visible Then OhneMeldungen(Sub() R.Show())
+        Return R()
+    End Function
+
+    Friend Function Feld(ByVal name As String) As Object
+        Return GetType(Rahmen).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(R)
+    End Function
+
+    ''' <summary>A copy of the German example show in a new folder, written with the separator BSlash gives.</summary>
+    Friend Function BeispielKopie() As String
+        Dim ziel As String = NeuerOrdner()
+        My.Computer.FileSystem.CopyDirectory(Path.Combine(My.Application.Info.DirectoryPath, "Beispiel_DE"), ziel)
+        Return BSlash(ziel)
+    End Function
+
+    ''' <summary>Opens a show as "Aktuelle Bildshow" does, from the registry; returns the message texts.</summary>
+    Friend Function Öffne(ByVal pfad As String) As List(Of String)
+        Gestartet()
+        Using k = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Lorvoria")
+            k.SetValue("PathShow", pfad)
+        End Using
+        Return OhneMeldungen(Sub() R.AktuelleBildshow())
     End Function
 
 End Module

@@ -1,0 +1,100 @@
+Imports Microsoft.Win32
+
+''' <summary>The main window: start, and the jobs on a whole show.</summary>
+Public Class RahmenTests
+
+    <Fact>
+    Public Sub StartMitLeererRegistry()
+        Registry.CurrentUser.DeleteSubKeyTree("Software\Lorvoria", False)
+        LORVORIA.My.MyProject.Forms.Rahmen = Nothing
+        Gestartet()
+        Assert.True(CBool(Feld("ladenok")))
+        Using k = Registry.CurrentUser.OpenSubKey("Software\Lorvoria")
+            Assert.NotNull(k)
+            Assert.True(Directory.Exists(CStr(k.GetValue("TreePathExp"))))
+        End Using
+        Assert.True(LORVORIA.My.MyProject.Forms.Protokoll.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub BeispielZeigtBilderTitelUndMenue()
+        Gestartet()
+        OhneMeldungen(Sub() R.BeispielWählen())
+        Assert.Equal({"B001.jpg", "B002.jpg", "B003.jpg", "B004.jpg"}, R.Dateien.Items.Cast(Of String).ToArray)
+        Assert.Equal("Willkommen", R.titelz1.Text)
+        Assert.Equal("Anfang", R.MT(3).Text)
+        Assert.Equal("B001", R.MB(3).Text)
+        Assert.True(bearbeitet)
+        Assert.True(R.m_Speichern.Enabled)
+    End Sub
+
+    ''' <summary>What is saved is read back the same: BA rows, parameter controls and menu slots.</summary>
+    <Fact>
+    Public Sub SpeichernUndWiederEinlesen()
+        Dim a As String = BeispielKopie()
+        Dim b As String = BeispielKopie()
+        Öffne(a)
+        R.titelz2.Text = "geändert"
+        R.CheckEndlos.Checked = True
+        R.PosX2.Value = 40
+        gauswahl = "2,4"
+        R.SprungListeToBA()
+        Dim vorher As String = Zustand()
+        R.Speichern.PerformClick()
+        Assert.Contains("&gauswahl=2,4", File.ReadAllText(a & "param.txt"))
+        Öffne(b)
+        Assert.NotEqual(vorher, Zustand())
+        Öffne(a)
+        Assert.Equal(vorher, Zustand())
+        Assert.True(File.Exists(a & "sounds/stille.mp3"))
+    End Sub
+
+    Private Function Zustand() As String
+        Dim s As New List(Of String)
+        For z As Integer = 0 To R.Dateien.Items.Count
+            For j As Integer = 0 To 15
+                s.Add(BA(z, j))
+            Next
+        Next
+        For Each c As Control In {R.CheckTitel, R.CheckMenu, R.CheckUtitel, R.CheckEndAni, R.CheckModus, R.CheckEndlos, R.CheckStartbild}
+            s.Add(CType(c, CheckBox).Checked.ToString)
+        Next
+        For Each c As Control In {R.titelvar, R.titelgrößevar, R.titelcolorvar, R.titelz1, R.titelz2, R.titelz3, R.PosX1, R.PosY1, R.PosX2, R.PosY2,
+                                   R.menuskinvar, R.menufontvar, R.menucolorvar, R.utitelvar, R.utitelfontvar, R.endanivar, R.haltezeit, R.startbildvar}
+            s.Add(c.Text)
+        Next
+        s.Add(R.OptionM1.Checked.ToString & R.OptionU.Checked.ToString & hdtv.ToString & gauswahl)
+        For i As Integer = 1 To 36
+            s.Add(R.MB(i).Text & "|" & R.MT(i).Text)
+        Next
+        Return String.Join(";", s)
+    End Function
+
+    <Fact>
+    Public Sub FormatWechselSchreibtAutorun()
+        Dim a As String = BeispielKopie()
+        Öffne(a)
+        Assert.False(hdtv)
+        OhneMeldungen(Sub() R.m_Format_1.PerformClick())
+        Assert.True(hdtv)
+        Assert.Contains("open=TVShow.exe", File.ReadAllText(a & "autorun.inf"))
+        OhneMeldungen(Sub() R.m_Format_0.PerformClick())
+        Assert.False(hdtv)
+        Assert.Contains("open=Start.exe", File.ReadAllText(a & "autorun.inf"))
+    End Sub
+
+    <Fact>
+    Public Sub ShowUeberDerLizenzGrenzeBleibtGesperrt()
+        Dim d As String = NeuerOrdner()
+        Directory.CreateDirectory(Path.Combine(d, "pictures"))
+        For i As Integer = 1 To 126
+            JpegSchreiben(Path.Combine(d, "pictures", Bildname(i) & ".jpg"), 8, 6)
+        Next
+        Dim texte = Öffne(BSlash(d))
+        Assert.Contains(texte, Function(t) t.Contains("ohne Lizenz"))
+        Assert.False(bearbeitet)
+        Assert.False(R.m_Speichern.Enabled)
+        Assert.False(File.Exists(Path.Combine(d, "param.txt")))
+    End Sub
+
+End Class
