@@ -89,3 +89,16 @@ Friend Module Hauptfenster
     End Function
 
 End Module
+
+''' <summary>Raises a protected event method of a control, as the framework does on user input.</summary>
+Friend Module Eingaben
+
+    Friend Sub Auslösen(ByVal c As Control, ByVal methode As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(methode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    Friend Function Knopf(ByVal f As Form, ByVal name As String) As Button
+        Return CType(f.Controls.Find(name, True)(0), Button)
+    End Function
+
+End Module

@@ -1,0 +1,75 @@
+''' <summary>Editing jobs on the main window, each through the control the user works with.</summary>
+Public Class BearbeitenTests
+
+    Private Function Geöffnet() As String
+        Dim a As String = BeispielKopie()
+        Öffne(a)
+        ' As a click on the second picture: it alone stays selected.
+        R.Dateien.SelectedIndex = 1
+        R.Dateien.SetSelected(0, False)
+        Return a
+    End Function
+
+    <Fact>
+    Public Sub MenuezeileUndUntertitelUeberlebenSpeichernUndOeffnen()
+        Dim a As String = Geöffnet()
+        R.P_Menuline.Text = "Neue Zeile"
+        Auslösen(R.P_Menuline, "OnKeyUp", New KeyEventArgs(Keys.E))
+        R.P_Untertitel.Text = "Neuer Untertitel"
+        Auslösen(R.P_Untertitel, "OnKeyUp", New KeyEventArgs(Keys.R))
+        Assert.Equal("Neue Zeile", R.MT(4).Text)
+        R.Speichern.PerformClick()
+        Öffne(BeispielKopie())
+        Öffne(a)
+        Assert.Equal("Neue Zeile", BA(2, 1))
+        Assert.Equal("Neuer Untertitel", BA(2, 2))
+    End Sub
+
+    <Fact>
+    Public Sub ZusatzAufDenPapierkorbNurNachJa()
+        Geöffnet()
+        dragname = "P_Sound"
+        Dim antwort As String = "Nein"
+        Dim fallen = Sub() OhneMeldungen(Sub() Auslösen(R.Papierkorb, "OnDragDrop", New DragEventArgs(Nothing, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)),
+                                         Sub(f) Knopf(f, antwort).PerformClick())
+        fallen()
+        Assert.Equal("stille.mp3|2", BA(2, 4))
+        antwort = "Ja"
+        fallen()
+        Assert.Equal("", BA(2, 4))
+        Assert.Equal("", R.P_Sound.Text)
+        Assert.NotEqual("", BA(2, 6))
+    End Sub
+
+    <Fact>
+    Public Sub ZusaetzeAufAnderesBildKopieren()
+        Geöffnet()
+        OhneMeldungen(Sub() R.m_ZusätzeCopy.PerformClick(),
+                      Sub(f)
+                          Dim z As ZusätzeCopy = f
+                          z.NachBild.Value = 4
+                          z.P_Teilbilder.Checked = False
+                          z.Ok.PerformClick()
+                      End Sub)
+        Assert.Equal("stille.mp3|2", BA(4, 4))
+        Assert.Equal("", BA(4, 6))
+        Assert.Equal("Kommentar zum letzten Bild|nur im Entwurf", BA(4, 12))
+    End Sub
+
+    <Fact>
+    Public Sub SprunglisteAusBildauswahlInBAUndParamTxt()
+        Dim a As String = Geöffnet()
+        OhneMeldungen(Sub() R.m_Bildsprungliste.PerformClick(),
+                      Sub(f)
+                          Dim b As Bildauswahl = f
+                          b.BildNr.Value = 4
+                          b.Ergänzen_B.PerformClick()
+                          b.Close()
+                      End Sub)
+        Assert.Equal("1,3,4", gauswahl)
+        Assert.NotEqual("", BA(4, 15))
+        R.Speichern.PerformClick()
+        Assert.Contains("&gauswahl=1,3,4", File.ReadAllText(a & "param.txt"))
+    End Sub
+
+End Class
