@@ -221,10 +221,18 @@ Public Module Tools
         pb.Image = b
     End Sub
 
-    ''' <summary>The selected picture BBB at the client size of the main preview.</summary>
+    ''' <summary>The selected picture BBB as large as fits the main preview, centred (a 16:9 picture fills its band).</summary>
     Public Function VorschauBild(ByVal pb As PictureBox) As Image
         If BBB Is Nothing Then Return Nothing
-        Return New Bitmap(BBB, pb.ClientSize)
+        Dim w As Integer = pb.ClientSize.Width
+        Dim h As Integer = pb.ClientSize.Height
+        Dim f As Single = Math.Min(w / BBB.Width, h / BBB.Height)
+        Dim b As New Bitmap(Math.Max(1, w), Math.Max(1, h))
+        Using g As Graphics = Graphics.FromImage(b)
+            g.Clear(SystemColors.ButtonFace)
+            g.DrawImage(BBB, 0.5F * (w - f * BBB.Width), 0.5F * (h - f * BBB.Height), f * BBB.Width, f * BBB.Height)
+        End Using
+        Return b
     End Function
 
     ''' <summary>
