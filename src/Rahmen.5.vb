@@ -483,6 +483,10 @@ Partial Friend Class Rahmen
                 Kom = Kom & vbCrLf & "Examine with the help of protocol the consistency of the show!"
                 System.Windows.Forms.MessageBox.Show(Kom, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
+            ' The refused show stays locked, also when it was opened from the menu.
+            BearbeitenNein()
+            m_BildimportLst.Enabled = False
+            B_BildimportLst.Enabled = False
             Exit Sub
         End If
 

@@ -346,6 +346,7 @@ Partial Friend Class Rahmen
     End Sub
 
     Public Sub m_Hilfe_Click() Handles m_Hilfe.Click, HS1.Click
+        hilfecode = curhelp
         Hilfe.Show()
         ' Setting TopMost and clearing it again brings Help to the front without keeping it above
         ' other windows.
