@@ -32,9 +32,6 @@ Public Class Farbauswahl
     Private Sub Farbauswahl_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         If Not Visible Then Exit Sub
         Try
-            ' Mittig über Rahmen, wie Entscheiden.
-            Left = Rahmen.Left + CInt(0.5 * (Rahmen.Width - Width))
-            Top = Rahmen.Top + CInt(0.5 * (Rahmen.Height - Height))
             If deutsch Then
                 Text = "Farbauswahl"
                 LRot.Text = "Rot"
@@ -51,6 +48,9 @@ Public Class Farbauswahl
             AcceptButton = OK
             CancelButton = Abbrechen
             FarbeZeigen(commoncolor)
+            ' Mittig über Rahmen, wie Entscheiden (zuletzt, damit die Werte auch ohne Rahmen stehen).
+            Left = Rahmen.Left + CInt(0.5 * (Rahmen.Width - Width))
+            Top = Rahmen.Top + CInt(0.5 * (Rahmen.Height - Height))
         Catch ex As Exception
             If deutsch Then Kom = "Fehler beim Laden der Form" & vbNewLine & ex.Message Else Kom = "Error by load form" & vbNewLine & ex.Message
             MessageBox.Show(Kom, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
