@@ -33,19 +33,16 @@ Public Class ShowSelect
     Private Sub SpracheAnpassen()
         If deutsch Then
             Text = "Bildshow wählen"
-            Ok_B.Text = "OK"
             Abbruch_B.Text = "Abbrechen"
         Else
             Text = "Select picture show"
-            Ok_B.Text = "OK"
             Abbruch_B.Text = "Cancel"
         End If
     End Sub
 
     Private Sub Ok_B_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Ok_B.Click
         Try
-            Dim ordner As String = VB.treepath
-            If VB.treetyp = "V" Then ordner = New DirectoryInfo(VB.treepath).Parent.FullName
+            Dim ordner As String = VB.treepath     ' ohne Bereichsknoten immer ein realer Ordner
             If Not VB.pathOk OrElse Not Directory.Exists(BSlash(ordner)) Then
                 If deutsch Then Kom = "Bitte ein Verzeichnis wählen" Else Kom = "Please select a folder"
                 MessageBox.Show(Kom, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
