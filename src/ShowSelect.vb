@@ -10,6 +10,9 @@ Public Class ShowSelect
         ' Schließen ohne OK gilt als Abbruch.
         exitok = False
         Try
+            'Formposition festlegen: mittig über Rahmen
+            Left = Rahmen.Left + CInt(0.5 * (Rahmen.Width - Width))
+            Top = Rahmen.Top + CInt(0.5 * (Rahmen.Height - Height))
             SpracheAnpassen()
             VB.deutsch = deutsch
             VB.treepath = PathShow
@@ -20,13 +23,6 @@ Public Class ShowSelect
         Catch ex As Exception
             If deutsch Then Kom = "Fehler beim Laden der Form" & vbNewLine & ex.Message Else Kom = "Error by load form" & vbNewLine & ex.Message
             MessageBox.Show(Kom, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
-        Try
-            'Formposition festlegen: mittig über Rahmen
-            Left = Rahmen.Left + CInt(0.5 * (Rahmen.Width - Width))
-            Top = Rahmen.Top + CInt(0.5 * (Rahmen.Height - Height))
-        Catch
-            ' Ohne Hauptfenster (nur in Tests denkbar) bleibt die Vorgabeposition.
         End Try
     End Sub
 
@@ -50,6 +46,8 @@ Public Class ShowSelect
             End If
             PathShow = BSlash(ordner)
             GroupShow = VB.treegroup
+            ' Opened from the menu after the example, the chosen show is stored again.
+            IsDemo = False
             exitok = True
             Close()
         Catch ex As Exception

@@ -72,4 +72,40 @@ Public Class BearbeitenTests
         Assert.Contains("&gauswahl=1,3,4", File.ReadAllText(a & "param.txt"))
     End Sub
 
+    <Fact>
+    Public Sub TitelfarbeAlsFlashFarbeInParamTxt()
+        Dim a As String = Geöffnet()
+        R.m_Parameter.PerformClick()
+        OhneMeldungen(Sub() R.Titelfarbe.PerformClick(),
+                      Sub(f)
+                          Dim fa As Farbauswahl = f
+                          fa.Rot.Value = &H12
+                          fa.Grün.Value = &H34
+                          fa.Blau.Value = &HAB
+                          fa.OK.PerformClick()
+                      End Sub)
+        Assert.Equal("0x1234AB", R.titelcolorvar.Text)
+        Assert.Equal(Color.FromArgb(&H12, &H34, &HAB).ToArgb, R.titelcolorvar.BackColor.ToArgb)
+        R.Speichern.PerformClick()
+        Assert.Contains(";0x1234AB;", File.ReadAllText(a & "param.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub ZiehenInPB1SetztTitelposition()
+        Geöffnet()
+        R.Dateien.SelectedIndex = 0
+        R.Dateien.SetSelected(1, False)
+        Dim r0 As Rectangle = R.PB1.zusrect
+        Assert.False(r0.IsEmpty)
+        Dim x As Integer = r0.X + r0.Width \ 2
+        Dim y As Integer = r0.Y + r0.Height \ 2
+        Auslösen(R.PB1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+        Auslösen(R.PB1, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, x + 30, y + 20, 0))
+        Auslösen(R.PB1, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, x + 30, y + 20, 0))
+        Dim z As Rectangle = R.PB1.zusrect
+        Assert.Equal(New Point(r0.X + 30, r0.Y + 20), z.Location)
+        Assert.Equal(CInt(100 * (z.X + 0.5 * z.Width) / R.PB1.ClientSize.Width), CInt(R.PosX1.Value))
+        Assert.Equal(CInt(100 * (z.Y + 0.5 * z.Height) / R.PB1.ClientSize.Height), CInt(R.PosY1.Value))
+    End Sub
+
 End Class

@@ -97,4 +97,25 @@ Public Class RahmenTests
         Assert.False(File.Exists(Path.Combine(d, "param.txt")))
     End Sub
 
+    <Fact>
+    Public Sub NeueShowWirdAngelegtUndBearbeitet()
+        Gestartet()
+        Dim ziel As String = Path.Combine(NeuerOrdner(), "Neue Show")
+        OhneMeldungen(Sub() R.m_NeueBildShow.PerformClick(),
+                      Sub(f)
+                          Dim s As ShowNew = f
+                          s.Ordner.Text = ziel
+                          s.Format1.Checked = True
+                          s.Anlegen.PerformClick()
+                      End Sub)
+        For Each d As String In {"pictures", "animations", "sounds", "fscommand"}
+            Assert.True(Directory.Exists(Path.Combine(ziel, d)))
+        Next
+        Assert.True(bearbeitet)
+        Assert.True(hdtv)
+        Assert.True(R.m_BildimportLst.Enabled)
+        Assert.Equal("LORVORIA - " & BSlash(ziel), R.Text)
+        Assert.True(File.Exists(Path.Combine(ziel, "TVShow.exe")))
+    End Sub
+
 End Class
