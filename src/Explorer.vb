@@ -1220,7 +1220,7 @@ Fuellen_jetzt:
                 If IMGMark(i) Then
 
                     ' Combined later with NormalPath to form the source path.
-                    fname = IFlA(i).ToString
+                    fname = IFlA(i).Name
                     Dateien.Items.Add(fname)
                 End If
             Next

@@ -1005,7 +1005,7 @@ gehraus:
         fname = Z.Tag.ToString
         For i = 0 To ANZ - 1
             ' Linear scan; the result is the last match, or -1 if none.
-            If IMGFls(i).ToString = fname Then ImagevonZelle = i
+            If IMGFls(i).Name = fname Then ImagevonZelle = i
         Next
     End Function
 
@@ -1017,7 +1017,7 @@ gehraus:
 
         ' Stays Nothing when the image is in none of the visible cells.
         ZellevonImage = Nothing
-        fname = IMGFls(i).ToString
+        fname = IMGFls(i).Name
 
         For n = 1 To Zellen
             Z = CType(Ex.Controls(N4(n)), Zelle)
@@ -1037,7 +1037,7 @@ gehraus:
             Me.Dateien.Items.Clear()
             For i = 0 To ANZ - 1
                 If IMGMark(i) Then
-                    fname = IMGFls(i).ToString
+                    fname = IMGFls(i).Name
                     Me.Dateien.Items.Add(fname)
                 End If
             Next
