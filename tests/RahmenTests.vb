@@ -118,4 +118,44 @@ Public Class RahmenTests
         Assert.True(File.Exists(Path.Combine(ziel, "TVShow.exe")))
     End Sub
 
+    <Fact>
+    Public Sub SpracheWechseltTexteUndWirdGespeichert()
+        Gestartet()
+        OhneMeldungen(Sub() R.m_Sprache_1.PerformClick())
+        Assert.False(deutsch)
+        Assert.Equal("&File", R.m_Datei.Text)
+        Using k = Registry.CurrentUser.OpenSubKey("Software\Lorvoria")
+            Assert.Equal("1", k.GetValue("Sprache"))
+        End Using
+        OhneMeldungen(Sub() R.m_Sprache_0.PerformClick())
+        Assert.True(deutsch)
+        Assert.Equal("&Datei", R.m_Datei.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DateinamenNachtraeglichPruefenMeldetUntauglicheNamen()
+        Dim a As String = BeispielKopie()
+        Öffne(a)
+        File.WriteAllText(a & "animations/Mein Bild.png", "")
+        R.m_DateinamenPrüfen.Checked = True
+        Dim texte = OhneMeldungen(Sub() R.m_DateinamenNachträglichPrüfen.PerformClick())
+        Assert.Single(texte)
+        Dim log As String = LORVORIA.My.MyProject.Forms.Protokoll.Liste.Text
+        Assert.Contains("mein bild.png", log)
+        Assert.DoesNotContain("Kritischer Dateiname stern.png", log)
+    End Sub
+
+    <Fact>
+    Public Sub FotoWirdAuf16zu9Aufgefuellt()
+        Dim a As String = BeispielKopie()
+        Öffne(a)
+        OhneMeldungen(Sub() R.m_Format_1.PerformClick())
+        Assert.True(R.m_FotoAnpassen.Available)
+        OhneMeldungen(Sub() R.m_FotoAnpassen.PerformClick(), Sub(f) Knopf(f, "Ausführen_B").PerformClick())
+        Using b As New Bitmap(a & "pictures/B001.jpg")
+            Assert.Equal(New Size(2731, 1536), b.Size)
+        End Using
+        Assert.Equal(New Size(2731, 1536), BBB.Size)
+    End Sub
+
 End Class
