@@ -108,4 +108,24 @@ Public Class BearbeitenTests
         Assert.Equal(CInt(100 * (z.Y + 0.5 * z.Height) / R.PB1.ClientSize.Height), CInt(R.PosY1.Value))
     End Sub
 
+    <Fact>
+    Public Sub GluehlampeZeigtUndVerbirgtDenTip()
+        Gestartet()
+        Auslösen(R.Glühlampe1, "OnClick", EventArgs.Empty)
+        Assert.True(R.Tip.Visible)
+        Assert.Equal(R.TB1TextDE, R.TB.Text)
+        Auslösen(R.Glühlampe1, "OnClick", EventArgs.Empty)
+        Assert.False(R.Tip.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub UmschaltF10OeffnetDieUebersichtDerZusaetze()
+        Geöffnet()
+        Auslösen(R, "OnKeyDown", New KeyEventArgs(Keys.F10 Or Keys.Shift))
+        Dim z As Zusaetze = LORVORIA.My.MyProject.Forms.Zusaetze
+        Assert.True(z.Visible)
+        Assert.Equal("stille.mp3|2", z.Grid.Rows(1).Cells(4).Value)
+        z.Close()
+    End Sub
+
 End Class

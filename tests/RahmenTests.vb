@@ -158,4 +158,21 @@ Public Class RahmenTests
         Assert.Equal(New Size(2731, 1536), BBB.Size)
     End Sub
 
+    <Fact>
+    Public Sub BildshowWaehlenOeffnetDenGewaehltenOrdner()
+        Dim a As String = BeispielKopie()
+        Gestartet()
+        OhneMeldungen(Sub() R.m_WählenBildShow.PerformClick(),
+                      Sub(f)
+                          Dim s As ShowSelect = f
+                          s.VB.treepath = a
+                          s.VB.Splitten()
+                          s.Ok_B.PerformClick()
+                      End Sub)
+        Assert.Equal(a, PathShow)
+        Assert.Equal(4, R.Dateien.Items.Count)
+        Assert.Equal("zur Beispielshow", R.titelz2.Text)
+        Assert.True(bearbeitet)
+    End Sub
+
 End Class
