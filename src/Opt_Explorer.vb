@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 ''' <summary>
 ''' Optionen des Bildimport-Explorers: ThumbSize ("1"/"2"/"3" klein/mittel/groß), SpeedVar ("S"
 ''' schnelle Vorschau über GetThumbnailImage, "L" skaliert über DrawImage), ExpVar ("Rollen" oder
@@ -74,8 +72,7 @@ Public Class Opt_Explorer
 
     ''' <summary>
     ''' Übernimmt die Felder in die globalen Werte, setzt OptExpChanged, wenn einer sich ändert, und
-    ''' schreibt alle nach Software\Lorvoria (ohne rkey über Registry.CurrentUser, der Schlüssel wird
-    ''' bei Bedarf angelegt).
+    ''' schreibt alle nach Software\Lorvoria.
     ''' </summary>
     Friend Sub Übernehmen()
         Dim neuThumb As String = If(Klein.Checked, "1", If(Groß.Checked, "3", "2"))
@@ -92,9 +89,7 @@ Public Class Opt_Explorer
         Zeilensprung = neuSprung
         SubNodeSize = neuKnoten
         Try
-            Dim basis As RegistryKey = If(rkey, Registry.CurrentUser)
-            subkey = basis.OpenSubKey("Software\Lorvoria", True)
-            If subkey Is Nothing Then subkey = basis.CreateSubKey("Software\Lorvoria")
+            subkey = rkey.OpenSubKey("Software\Lorvoria", True)
             ' Die Namen genau so, wie Rahmen_Load sie liest (Groß-/Kleinschreibung zählt).
             subkey.SetValue("ThumbSize", ThumbSize)
             subkey.SetValue("Speedvar", SpeedVar)

@@ -58,7 +58,7 @@ Public Class ShowNew
     ''' </summary>
     Private Function Vorschlag() As String
         Dim ort As String = MyUserPath()
-        Dim akt As String = PathShow.Replace("\"c, Path.DirectorySeparatorChar).TrimEnd(Path.DirectorySeparatorChar)
+        Dim akt As String = NormPfad(PathShow).TrimEnd(Path.DirectorySeparatorChar)
         If akt <> "" AndAlso Directory.Exists(akt) Then
             Dim eltern As DirectoryInfo = Directory.GetParent(akt)
             If eltern IsNot Nothing Then ort = eltern.FullName
@@ -78,7 +78,7 @@ Public Class ShowNew
     ''' <summary>Chooses the place; the name typed so far is kept.</summary>
     Private Sub Durchsuchen_Click(sender As Object, e As EventArgs) Handles Durchsuchen.Click
         Try
-            Dim pfad As String = Ordner.Text.Trim.Replace("\"c, Path.DirectorySeparatorChar).TrimEnd(Path.DirectorySeparatorChar)
+            Dim pfad As String = NormPfad(Ordner.Text.Trim).TrimEnd(Path.DirectorySeparatorChar)
             Dim name As String = If(pfad.IndexOfAny(Path.GetInvalidPathChars) < 0, Path.GetFileName(pfad), "")
             Using dlg As New FolderBrowserDialog
                 dlg.Description = IIf(deutsch, "Ort der neuen Bildshow wählen", "Select the place of the new picture show")
@@ -112,7 +112,7 @@ Public Class ShowNew
     ''' </summary>
     Friend Function Übernehmen() As Boolean
         Try
-            Dim pfad As String = Ordner.Text.Trim.Replace("\"c, Path.DirectorySeparatorChar).TrimEnd(Path.DirectorySeparatorChar)
+            Dim pfad As String = NormPfad(Ordner.Text.Trim).TrimEnd(Path.DirectorySeparatorChar)
             Kom = ""
             If pfad = "" Then
                 If deutsch Then Kom = "Bitte geben Sie den Namen der neuen Bildshow an." Else Kom = "Please enter the name of the new picture show."

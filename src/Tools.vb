@@ -56,7 +56,8 @@ Public Module Tools
         Return pfad & Path.DirectorySeparatorChar
     End Function
 
-    Private Function NormPfad(ByVal s As String) As String
+    ''' <summary>The path with backslashes written as this machine's separator.</summary>
+    Friend Function NormPfad(ByVal s As String) As String
         Return s.Replace("\"c, Path.DirectorySeparatorChar)
     End Function
 

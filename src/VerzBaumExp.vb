@@ -184,11 +184,11 @@ Public Class VerzBaumExp
         vollständig = False
         If String.IsNullOrWhiteSpace(pfad) Then Return Nothing
         Dim sep As Char = Path.DirectorySeparatorChar
-        Dim s As String = Einheitlich(pfad.Trim)
+        Dim s As String = BSlash(pfad.Trim)
         Dim k As TreeNode = Nothing
         Dim länge As Integer = 0
         For Each w As TreeNode In tv.Nodes
-            Dim r As String = Einheitlich(CType(w.Tag, Knoten).Pfad)
+            Dim r As String = BSlash(CType(w.Tag, Knoten).Pfad)
             If s.StartsWith(r, StringComparison.OrdinalIgnoreCase) AndAlso r.Length > länge Then
                 k = w
                 länge = r.Length
@@ -204,14 +204,6 @@ Public Class VerzBaumExp
         Next
         vollständig = True
         Return k
-    End Function
-
-    ' Beide Trenner in den dieses Rechners, mit Trenner am Ende.
-    Private Shared Function Einheitlich(ByVal p As String) As String
-        Dim sep As Char = Path.DirectorySeparatorChar
-        p = p.Replace("\"c, sep).Replace("/"c, sep)
-        If Not p.EndsWith(sep) Then p &= sep
-        Return p
     End Function
 
     Private Shared Function Suchen(ByVal k As TreeNode, ByVal name As String, ByVal letzter As Boolean) As TreeNode

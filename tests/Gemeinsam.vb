@@ -79,12 +79,26 @@ Friend Module Hauptfenster
         Return BSlash(ziel)
     End Function
 
+    ''' <summary>A show folder with only its pictures B001.jpg ... (tiny), written with BSlash's separator.</summary>
+    Friend Function ShowMitBildern(ByVal anzahl As Integer) As String
+        Dim d As String = NeuerOrdner()
+        Directory.CreateDirectory(Path.Combine(d, "pictures"))
+        For i As Integer = 1 To anzahl
+            JpegSchreiben(Path.Combine(d, "pictures", Bildname(i) & ".jpg"), 8, 6)
+        Next
+        Return BSlash(d)
+    End Function
+
+    Friend Sub Einstellen(ByVal name As String, ByVal wert As String)
+        Using k = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Lorvoria")
+            k.SetValue(name, wert)
+        End Using
+    End Sub
+
     ''' <summary>Opens a show as "Aktuelle Bildshow" does, from the registry; returns the message texts.</summary>
     Friend Function Öffne(ByVal pfad As String) As List(Of String)
         Gestartet()
-        Using k = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Lorvoria")
-            k.SetValue("PathShow", pfad)
-        End Using
+        Einstellen("PathShow", pfad)
         Return OhneMeldungen(Sub() R.AktuelleBildshow())
     End Function
 

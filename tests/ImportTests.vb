@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 ''' <summary>Picture import jobs, through the import windows as the main window opens them.</summary>
 Public Class ImportTests
 
@@ -13,12 +11,6 @@ Public Class ImportTests
         Next
         Return d
     End Function
-
-    Private Sub Einstellen(ByVal name As String, ByVal wert As String)
-        Using k = Registry.CurrentUser.CreateSubKey("Software\Lorvoria")
-            k.SetValue(name, wert)
-        End Using
-    End Sub
 
     ''' <summary>ImportBild opened from the menu on the folder q, with the first n files selected.</summary>
     Private Function Liste(ByVal q As String, ByVal n As Integer) As ImportBild
@@ -99,12 +91,8 @@ Public Class ImportTests
 
     <Fact>
     Public Sub LizenzgrenzeVerweigertImport()
-        Dim d As String = NeuerOrdner()
-        Directory.CreateDirectory(Path.Combine(d, "pictures"))
-        For i As Integer = 1 To 124
-            JpegSchreiben(Path.Combine(d, "pictures", Bildname(i) & ".jpg"), 8, 6)
-        Next
-        Öffne(BSlash(d))
+        Dim d As String = ShowMitBildern(124)
+        Öffne(d)
         Dim ib As ImportBild = Liste(Quelle(2, 40, 30), 2)
         Dim texte = OhneMeldungen(Sub() ib.Anfügen.PerformClick())
         ib.Close()

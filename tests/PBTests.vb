@@ -142,8 +142,10 @@ Public Class PBTests
     Public Sub OptionenSchreibenDieWerteUndMeldenNurEineÄnderung()
         Dim alt = (ThumbSize, SpeedVar, ExpVar, Zeilensprung, SubNodeSize, rkey)
         Try
-            rkey = Nothing
+            ' As Init leaves it: the current user's registry with the program's key.
+            rkey = Registry.CurrentUser
             Registry.CurrentUser.DeleteSubKeyTree("Software\Lorvoria", False)
+            Registry.CurrentUser.CreateSubKey("Software\Lorvoria").Close()
             ThumbSize = "2" : SpeedVar = "S" : ExpVar = "Rollen" : Zeilensprung = 1 : SubNodeSize = 100
             Using f As New Opt_Explorer
                 f.Anzeigen()

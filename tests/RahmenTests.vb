@@ -85,12 +85,8 @@ Public Class RahmenTests
 
     <Fact>
     Public Sub ShowUeberDerLizenzGrenzeBleibtGesperrt()
-        Dim d As String = NeuerOrdner()
-        Directory.CreateDirectory(Path.Combine(d, "pictures"))
-        For i As Integer = 1 To 126
-            JpegSchreiben(Path.Combine(d, "pictures", Bildname(i) & ".jpg"), 8, 6)
-        Next
-        Dim texte = Öffne(BSlash(d))
+        Dim d As String = ShowMitBildern(126)
+        Dim texte = Öffne(d)
         Assert.Contains(texte, Function(t) t.Contains("ohne Lizenz"))
         Assert.False(bearbeitet)
         Assert.False(R.m_Speichern.Enabled)
