@@ -63,7 +63,7 @@ Partial Class Bildauswahl
         Me.BildNr.Name = "BildNr"
         Me.BildNr.Size = New System.Drawing.Size(48, 20)
         Me.BildNr.TabIndex = 1
-        Me.BildNr.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.BildNr.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.BildNr.Value = New Decimal(New Integer() {2, 0, 0, 0})
         '
         'Label2

@@ -68,7 +68,7 @@ Partial Class Farbauswahl
         Me.Rot.Name = "Rot"
         Me.Rot.Size = New System.Drawing.Size(55, 20)
         Me.Rot.TabIndex = 1
-        Me.Rot.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Rot.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Grün
         '
@@ -77,7 +77,7 @@ Partial Class Farbauswahl
         Me.Grün.Name = "Grün"
         Me.Grün.Size = New System.Drawing.Size(55, 20)
         Me.Grün.TabIndex = 2
-        Me.Grün.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Grün.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Blau
         '
@@ -86,7 +86,7 @@ Partial Class Farbauswahl
         Me.Blau.Name = "Blau"
         Me.Blau.Size = New System.Drawing.Size(55, 20)
         Me.Blau.TabIndex = 3
-        Me.Blau.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Blau.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Vorschau
         '

@@ -301,7 +301,7 @@ Public Class ImportBildExp
     Private Sub MPLimit_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) _
     Handles MPLimit.Validating
 
-        Dim z As Double = CDbl(MPLimit.Text)
+        Dim z As Double = Double.Parse(MPLimit.Text, Globalization.CultureInfo.GetCultureInfo("de-DE"))
 
         If hdtv Then
             If z > 3.6864 Then

@@ -318,10 +318,13 @@ Partial Friend Class Rahmen
         End If
     End Sub
 
+    ''' <summary>True while Zahl_TextChanged carries a Text set in code into Value.</summary>
+    Private textgesetzt As Boolean
+
     Private Sub P_Vpos_ValueChanged() Handles P_Vpos.ValueChanged
-        ' Only the user and FotoAnpassen, which resets it, change the position; ZeigeZusätze
-        ' only shows it.
-        If Not (P_Vpos.ContainsFocus Or Application.OpenForms.OfType(Of FotoAnpassen).Any) Then Exit Sub
+        ' The user (arrows or typing) and FotoAnpassen, which resets it, change the position;
+        ' ZeigeZusätze only shows it, by setting Text.
+        If textgesetzt And Not P_Vpos.ContainsFocus Then Exit Sub
         BA(bnr, 14) = CStr(P_Vpos.Value)
         ZeichneAllRectsBild()
     End Sub
@@ -334,7 +337,10 @@ Partial Friend Class Rahmen
         Dim n As NumericUpDown = sender
         If Not IsNumeric(n.Text) Then Exit Sub
         Dim v As Decimal = Math.Max(n.Minimum, Math.Min(n.Maximum, CDec(n.Text)))
+        ' On .NET reading Value takes the Text over; on Mono setting it does.
+        textgesetzt = True
         If n.Value <> v Then n.Value = v
+        textgesetzt = False
     End Sub
 
 #End Region

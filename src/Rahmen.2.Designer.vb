@@ -235,7 +235,7 @@ Partial Class ZusätzeCopy
         Me.VonBild.Size = New System.Drawing.Size(47, 20)
         Me.VonBild.TabIndex = 14
         Me.VonBild.TabStop = False
-        Me.VonBild.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.VonBild.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'NachBild
         '
@@ -244,7 +244,7 @@ Partial Class ZusätzeCopy
         Me.NachBild.Name = "NachBild"
         Me.NachBild.Size = New System.Drawing.Size(47, 20)
         Me.NachBild.TabIndex = 15
-        Me.NachBild.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.NachBild.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Hinweis
         '

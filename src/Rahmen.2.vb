@@ -313,7 +313,7 @@ Partial Friend Class Rahmen
         m_Zusammenstellung.Enabled = True
         m_Parameter.Enabled = True
         m_Gliederung.Enabled = True
-        Dateien.BackColor = System.Drawing.ColorTranslator.FromOle(-2147483624)
+        Dateien.BackColor = System.Drawing.SystemColors.Info
         Dateien.Enabled = True
         BildNr.BackColor = System.Drawing.Color.White
         BildNr.ReadOnly = False

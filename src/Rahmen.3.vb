@@ -505,7 +505,7 @@ Partial Friend Class Rahmen
             BBB = b2.Clone
             g.Dispose()
             b1.Dispose()
-            If hdtv Then Bild.zeigcut = True
+            Bild.zeigcut = hdtv
             Bild.Image = VorschauBild(Bild)
             Bild.Invalidate()
             ' bnr is one-based, unlike SelectedIndex. Bildname, ImportBild and Explorer all
@@ -618,6 +618,9 @@ Partial Friend Class Rahmen
         ' Clicking a button that is already checked switches to the other layout. Moving to one
         ' column always goes through MenüGeeignet and is refused when it returns False; moving to
         ' two columns never is. MenuArrayFüllen runs only when the layout actually changes.
+        ' Mono toggles rb before Click despite AutoCheck off; the other button still shows the
+        ' state before the click, so rb is set back to it.
+        rb.Checked = Not If(rb Is OptionM1, OptionM2, OptionM1).Checked
         If rb.Name = "OptionM1" Then
             If Not rb.Checked Then
                 If MenüGeeignet() Then

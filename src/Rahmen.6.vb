@@ -406,7 +406,7 @@ Partial Friend Class Rahmen
                 PP(Kom, 0, "")
             End If
             ' zeigcut is set before the redraws below so that they use it.
-            If hdtv Then Bild.zeigcut = True
+            Bild.zeigcut = hdtv
             ZeichneAllRectsBild()
             ZeichneRectTitelPB1()
             ZeichneRectMenuPB2()

@@ -461,9 +461,10 @@ Partial Friend Class Rahmen
     Private Sub Menu_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Dim b As Label = sender
         ' A drag starts on the first move after a press. Resetting mdown allows only one drag per
-        ' press.
-        If mdown Then DoDragDrop(b.Text, DragDropEffects.Copy)
+        ' press; it is reset first, since Mono runs pending mouse moves inside DoDragDrop.
+        Dim ziehen As Boolean = mdown
         mdown = False
+        If ziehen Then DoDragDrop(b.Text, DragDropEffects.Copy)
     End Sub
 
     Private Sub Menu_Dragenter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs)
@@ -590,6 +591,7 @@ Partial Friend Class Rahmen
 
     Private Sub P_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If mdown Then
+            mdown = False
             If TypeOf (sender) Is TextBox Then
                 Dim t As TextBox = sender
                 DoDragDrop(t.Text, DragDropEffects.Copy)
@@ -598,7 +600,6 @@ Partial Friend Class Rahmen
                 Dim l As Label = sender
                 DoDragDrop(l.Text, DragDropEffects.Copy)
             End If
-            mdown = False
         End If
     End Sub
     Private Sub P_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)

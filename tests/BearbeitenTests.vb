@@ -17,12 +17,15 @@ Public Class BearbeitenTests
         Auslösen(R.P_Menuline, "OnKeyUp", New KeyEventArgs(Keys.E))
         R.P_Untertitel.Text = "Neuer Untertitel"
         Auslösen(R.P_Untertitel, "OnKeyUp", New KeyEventArgs(Keys.R))
+        OhneMeldungen(Sub() R.m_Format_1.PerformClick())
+        R.P_Vpos.UpButton()
         Assert.Equal("Neue Zeile", R.MT(4).Text)
         R.Speichern.PerformClick()
         Öffne(BeispielKopie())
         Öffne(a)
         Assert.Equal("Neue Zeile", BA(2, 1))
         Assert.Equal("Neuer Untertitel", BA(2, 2))
+        Assert.Equal("1", BA(2, 14))
     End Sub
 
     <Fact>

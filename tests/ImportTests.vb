@@ -90,6 +90,18 @@ Public Class ImportTests
     End Sub
 
     <Fact>
+    Public Sub ImportBildExpLaesstSichSchliessen()
+        Öffne(BeispielKopie())
+        ExpVar = "Zeilen"
+        R.m_BildimportExp.PerformClick()
+        Dim ie As ImportBildExp = LORVORIA.My.MyProject.Forms.ImportBildExp
+        ie.MPLimit.Focus()
+        ie.Close()
+        Assert.False(ie.Visible)
+        Assert.True(R.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub LizenzgrenzeVerweigertImport()
         Dim d As String = ShowMitBildern(124)
         Öffne(d)

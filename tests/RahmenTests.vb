@@ -37,6 +37,8 @@ Public Class RahmenTests
         R.titelz2.Text = "geändert"
         R.CheckEndlos.Checked = True
         R.PosX2.Value = 40
+        R.OptionM2.PerformClick()
+        Assert.False(R.OptionM1.Checked)
         gauswahl = "2,4"
         R.SprungListeToBA()
         Dim vorher As String = Zustand()
@@ -81,6 +83,10 @@ Public Class RahmenTests
         OhneMeldungen(Sub() R.m_Format_0.PerformClick())
         Assert.False(hdtv)
         Assert.Contains("open=Start.exe", File.ReadAllText(a & "autorun.inf"))
+        ' A 4:3 show opened after a 16:9 one shows no 16:9 band.
+        OhneMeldungen(Sub() R.m_Format_1.PerformClick())
+        Öffne(BeispielKopie())
+        Assert.False(R.Bild.zeigcut)
     End Sub
 
     <Fact>
