@@ -462,9 +462,10 @@ Partial Friend Class Rahmen
         Dim b As Label = sender
         ' A drag starts on the first move after a press. Resetting mdown allows only one drag per
         ' press; it is reset first, since Mono runs pending mouse moves inside DoDragDrop.
-        Dim ziehen As Boolean = mdown
-        mdown = False
-        If ziehen Then DoDragDrop(b.Text, DragDropEffects.Copy)
+        If mdown Then
+            mdown = False
+            DoDragDrop(b.Text, DragDropEffects.Copy)
+        End If
     End Sub
 
     Private Sub Menu_Dragenter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs)
