@@ -164,7 +164,7 @@ Partial Class ImportBild
         Me.BildNr1.Name = "BildNr1"
         Me.BildNr1.Size = New System.Drawing.Size(54, 20)
         Me.BildNr1.TabIndex = 4
-        Me.BildNr1.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
+        Me.BildNr1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.BildNr1.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'BildNr2
@@ -175,7 +175,7 @@ Partial Class ImportBild
         Me.BildNr2.Name = "BildNr2"
         Me.BildNr2.Size = New System.Drawing.Size(54, 20)
         Me.BildNr2.TabIndex = 6
-        Me.BildNr2.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
+        Me.BildNr2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.BildNr2.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         Me.BildNr2.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '

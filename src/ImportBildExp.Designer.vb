@@ -290,7 +290,7 @@ Partial Class ImportBildExp
         Me.Kompression.Name = "Kompression"
         Me.Kompression.Size = New System.Drawing.Size(50, 20)
         Me.Kompression.TabIndex = 2
-        Me.Kompression.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Kompression.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.Kompression.Value = New Decimal(New Integer() {95, 0, 0, 0})
         '
         'BildNr2

@@ -151,7 +151,7 @@ Partial Class Opt_Explorer
         Me.Sprung.Name = "Sprung"
         Me.Sprung.Size = New System.Drawing.Size(60, 20)
         Me.Sprung.TabIndex = 4
-        Me.Sprung.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Sprung.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.Sprung.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'LKnoten
@@ -171,7 +171,7 @@ Partial Class Opt_Explorer
         Me.Knoten.Name = "Knoten"
         Me.Knoten.Size = New System.Drawing.Size(60, 20)
         Me.Knoten.TabIndex = 5
-        Me.Knoten.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Knoten.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.Knoten.Value = New Decimal(New Integer() {100, 0, 0, 0})
         '
         'OK
