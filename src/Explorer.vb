@@ -1434,7 +1434,7 @@ Fuellen_jetzt:
             With Rahmen
                 .DateienRefresh()
                 ' SelectedIndex is 0-based, so index BildNr1 is the first inserted picture, which
-                ' has number BildNr1 + 1.
+                ' has number BildNr1 + 1. Rahmen's Bildwechsel then sets BildNr1 to that number.
                 .Dateien.SelectedIndex = CShort(BildNr1.Text)
                 .letztesbild.Text = Rahmen.Dateien.Items.Count.ToString
                 .MenuArrayFüllen()
@@ -1443,9 +1443,9 @@ Fuellen_jetzt:
 
 
             If deutsch Then
-                Kom = Anz & " mal ab " & Bildname(CShort(BildNr1.Text) + 1) & " eingefügt; Gesamtanzahl " & Rahmen.Dateien.Items.Count
+                Kom = Anz & " mal ab " & Bildname(CShort(BildNr1.Text)) & " eingefügt; Gesamtanzahl " & Rahmen.Dateien.Items.Count
             Else
-                Kom = Anz & " times from " & Bildname(CShort(BildNr1.Text) + 1) & " inserted; Total count " & Rahmen.Dateien.Items.Count
+                Kom = Anz & " times from " & Bildname(CShort(BildNr1.Text)) & " inserted; Total count " & Rahmen.Dateien.Items.Count
             End If
             PP(Kom, 0, "")
 

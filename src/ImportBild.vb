@@ -322,13 +322,13 @@ Friend Class ImportBild
             Next
             Rahmen.DateienRefresh()
             ' SelectedIndex is 0-based, so index BildNr1 selects picture BildNr1 + 1, the first
-            ' inserted one.
+            ' inserted one. Rahmen's Bildwechsel then sets BildNr1 to that number, which the log names.
             Rahmen.Dateien.SelectedIndex = CShort(BildNr1.Text)
             Rahmen.letztesbild.Text = Rahmen.Dateien.Items.Count
             If deutsch Then
-                kom = anzahl & " mal ab " & Bildname(CShort(BildNr1.Text) + 1) & " eingefügt; Gesamtanzahl " & Rahmen.Dateien.Items.Count
+                kom = anzahl & " mal ab " & Bildname(CShort(BildNr1.Text)) & " eingefügt; Gesamtanzahl " & Rahmen.Dateien.Items.Count
             Else
-                kom = anzahl & " times from " & Bildname(CShort(BildNr1.Text) + 1) & " inserted; Total count " & Rahmen.Dateien.Items.Count
+                kom = anzahl & " times from " & Bildname(CShort(BildNr1.Text)) & " inserted; Total count " & Rahmen.Dateien.Items.Count
             End If
             PP(kom, 0, "")
         Catch ex As Exception

@@ -50,6 +50,7 @@ Public Class ImportTests
         OhneMeldungen(Sub() ib.Einfügen.PerformClick())
         ib.Close()
         Assert.Equal(5, R.Dateien.Items.Count)
+        Assert.Contains("1 mal ab B002 eingefügt", LORVORIA.My.MyProject.Forms.Protokoll.Liste.Text)
         Assert.Equal("", BA(2, 4))
         Assert.Equal("stille.mp3|2", BA(3, 4))
         Assert.Equal("Stern und Musik", BA(3, 1))
