@@ -520,6 +520,7 @@ Partial Friend Class Rahmen
             ZeichneAllRectsBild()
             ' BM1 is refreshed only when the first picture in the list is selected.
             If Dateien.SelectedIndex = 0 Then BM1 = b2.Clone
+            b2.Dispose()
             ' Fitting a photo to 16:9 is offered only in HDTV format with exactly one picture
             ' selected; in every other case the entry and its separator are hidden.
             If hdtv Then

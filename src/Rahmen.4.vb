@@ -159,14 +159,16 @@ Partial Class Rahmen
             If BA(bnr, 10) <> "" Then
                 ' Text 2 shares rect 4 with Text 1 and replaces it when both are set.
                 Dim fontname As String = Token(BA(bnr, 10), 1, ";")
-                If fontname = "X" Then Exit Sub
-                Dim F2 As Integer = Token(BA(bnr, 10), 3, ";")
-                Dim F1 As Integer = Token(BA(bnr, 10), 7, ";")
-                Dim vers As Integer = Token(BA(bnr, 10), 8, ";")
-                Dim fstext As String = Token(BA(bnr, 10), 10, ";")
-                Bild.zeigrect4 = True
-                Bild.vertpos = IIf(hdtv, P_Vpos.Value, 0)
-                Bild.drawrect4 = VIrect(PBw, w, F1, vers, F2, fontname, fstext)
+                ' A skipped entry ("X") sets no area, and the areas after it are still set.
+                If fontname <> "X" Then
+                    Dim F2 As Integer = Token(BA(bnr, 10), 3, ";")
+                    Dim F1 As Integer = Token(BA(bnr, 10), 7, ";")
+                    Dim vers As Integer = Token(BA(bnr, 10), 8, ";")
+                    Dim fstext As String = Token(BA(bnr, 10), 10, ";")
+                    Bild.zeigrect4 = True
+                    Bild.vertpos = IIf(hdtv, P_Vpos.Value, 0)
+                    Bild.drawrect4 = VIrect(PBw, w, F1, vers, F2, fontname, fstext)
+                End If
             End If
             ' zeitdadatum
             If BA(bnr, 13) <> "" Then
@@ -197,7 +199,7 @@ Partial Class Rahmen
                     For dx = 11 To 20
                         Dim zs As String = Token(BA(bnr, 11), dx, ";")
                         If zs <> "" Then
-                            If dx > 11 Then sprtext &= vbNewLine
+                            If sprtext <> "" Then sprtext &= vbNewLine
                             sprtext &= zs
                         End If
                     Next
@@ -562,6 +564,9 @@ Partial Class Rahmen
 
 
             Dim gro As SizeF = G1.MeasureString(textvar, fontx)
+            fontx.Dispose()
+            G1.Dispose()
+            bg.Dispose()
 
             ' Padding of 50 pixels at a height of 768 is added to both sides, e.g. 25 at height
             ' 384.

@@ -71,6 +71,9 @@ Partial Friend Class Rahmen
             Dim zf As New Font("Arial", ganz, FontStyle.Regular, Zg.PageUnit)
             ' Größe des gescriebenen Textes ausmessen
             Dim prSize As SizeF = Zg.MeasureString(ztitelvar, zf)
+            zf.Dispose()
+            Zg.Dispose()
+            Zbmp.Dispose()
             ' Zeilenabstand korrigieren
             Dim zspac As Single = 0.75 ' Zeilenabstand
             ' Größe des Textes im Rechteck

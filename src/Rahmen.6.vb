@@ -135,7 +135,7 @@ Partial Friend Class Rahmen
                         Case "U"
                             BA(zeile, 2) = v
                         Case "C"
-                            If Not Enthalten(v.Substring(0, 1), "0123456789") Then v = ""
+                            If v <> "" AndAlso Not Enthalten(v.Substring(0, 1), "0123456789") Then v = ""
                             BA(zeile, 3) = v
                         Case "S"
                             BA(zeile, 4) = v
@@ -166,8 +166,8 @@ Partial Friend Class Rahmen
                             If Not v.Contains(";") Then v = "X;" + v
                             Dim teile() As String = Split(v, ";")
                             ' The ninth field is always overwritten with "99". A value with fewer
-                            ' than nine fields throws here, and the Catch then ends the whole
-                            ' read, leaving the later lines unread.
+                            ' than nine fields gets empty fields up to the ninth first.
+                            If teile.Length < 9 Then ReDim Preserve teile(8)
                             teile(8) = "99"
                             v = Join(teile, ";")
                             BA(zeile, 10) = v

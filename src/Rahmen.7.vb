@@ -288,6 +288,7 @@ Partial Friend Class Rahmen
 
             End If
             MessageBox.Show(fe, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End If
         If deutsch Then
             fe = "Nachträgliche Prüfung der Dateinamen auf volle Tauglichkeit für Internet ein"
@@ -542,7 +543,8 @@ Partial Friend Class Rahmen
         Next
         ' Example in row mode: 10 slides with titles give MenuLines = 12 and mz = 6. Entries 1 to
         ' 4 go to slots 3 to 6, and entries 5 to 10 go to slots 19 to 24.
-        mz = (1 + MenuLines) \ 2
+        ' Only 36 slots exist, so the left column ends at slot 18 at the latest.
+        mz = (1 + Math.Min(MenuLines, 36)) \ 2
         i = 2                               ' Überschrift steht schon
         hz = 2
         For z = 1 To Dateien.Items.Count

@@ -11,10 +11,10 @@ Inherits System.Windows.Forms.Form
   ''' A Declare without Ansi, Unicode or Auto marshals strings as ANSI, which matches the
   ''' FindWindowA entry point named in the Alias. Passing Nothing for either argument drops that
   ''' criterion from the match. Win32 returns zero when no window matches, so callers must check for
-  ''' zero before using the handle.
+  ''' IntPtr.Zero before using the handle, which is pointer-sized like the native return.
   ''' </summary>
   Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" ( _
-    ByVal lpClassName As String, ByVal lpWindowName As String) As Long
+    ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
 
   ''' <summary>
   ''' The Alias binds this scroll-specific name to the general SendMessageA export, which is needed

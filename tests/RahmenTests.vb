@@ -72,6 +72,32 @@ Public Class RahmenTests
         Return String.Join(";", s)
     End Function
 
+    ''' <summary>An empty C line and a bare V value do not end the read; a skipped text 2 ("X") still lets the later areas show.</summary>
+    <Fact>
+    Public Sub ParamTxtMitLeerenUndKurzenZeilenUndUebersprungenemText2()
+        Dim a As String = BeispielKopie()
+        File.AppendAllText(a & "param.txt", "&C001=" & vbCrLf & "&V003=kurz" & vbCrLf & "&V002=X;1;50;;;;50;50;;1.778" & vbCrLf & "&U004=gelesen" & vbCrLf)
+        Assert.Empty(Öffne(a))
+        Assert.Equal("X;kurz;;;;;;;99", BA(3, 10))
+        Assert.Equal("gelesen", BA(4, 2))
+        R.Dateien.SelectedIndex = 1
+        R.Dateien.SetSelected(0, False)
+        Assert.True(R.Bild.zeigrect1)
+        Assert.False(R.Bild.zeigrect4)
+    End Sub
+
+    ''' <summary>In rows, 34 titled pictures fill the left column to slot 18 and the right one from 19, none lost.</summary>
+    <Fact>
+    Public Sub MenueInZeilenMitMehrAls34Titeln()
+        Dim d As String = ShowMitBildern(36)
+        Dim titel = Enumerable.Range(1, 36).Select(Function(i) "T" & i).ToArray
+        File.WriteAllLines(d & "param.txt", Enumerable.Range(1, 36).Select(Function(i) "&menuline" & (i + 2).ToString("00") & "=" & Bildname(i) & "|" & titel(i - 1)))
+        Öffne(d)
+        R.OptionM2.PerformClick()
+        R.MenuArrayFüllen()
+        Assert.Equal(titel.Take(34), Enumerable.Range(3, 34).Select(Function(i) R.MT(i).Text))
+    End Sub
+
     <Fact>
     Public Sub FormatWechselSchreibtAutorun()
         Dim a As String = BeispielKopie()
