@@ -124,7 +124,11 @@ Public Class Bildauswahl
             Auswahl.Text = Join(temp, ",")
             Exit Sub
         Else
-            MsgBox("Bildnummer ist noch nicht vorhanden")
+            If deutsch = True Then
+                MsgBox("Bildnummer ist noch nicht vorhanden")
+            Else
+                MsgBox("The picture number is missing yet")
+            End If
             Exit Sub
         End If
 

@@ -89,6 +89,7 @@ Public Class FotoAnpassen
         Farbauswahl.ShowDialog()
         Me.Enabled = True
         BackFarbe.BackColor = commoncolor
+        MyBrush.Dispose()
         MyBrush = New SolidBrush(commoncolor)
         Bild.Invalidate()
 
@@ -103,6 +104,7 @@ Public Class FotoAnpassen
         ' The scale is relative to the frame height, so at 100 % the photo's height fills the
         ' preview. Example: B1 height 3000, HV 225 gives skal 0.075.
         skal = CSng(0.01 * Convert.ToSingle(Skalierung.Value) * HV / B1.Height)
+        If B2 IsNot Nothing Then B2.Dispose()
         B2 = SkalBmp(B1, skal, skal)
 
         rect1 = New Rectangle(0, 0, WV, HV)
@@ -175,6 +177,7 @@ Public Class FotoAnpassen
 
         B1.Dispose()
         B2.Dispose()
+        MyBrush.Dispose()
 
     End Sub
 

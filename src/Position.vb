@@ -89,7 +89,11 @@ Public Class Position
         Dim yb As Integer = 0.5 * (mypb.ClientRectangle.Height - 1)
         DrawArea.DrawLine(blackPen, xa, 0, xa, ya)
         DrawArea.DrawLine(blackPen, 0, yb, xb, yb)
+        DrawArea.Dispose()
+        blackPen.Dispose()
+        Dim altesBild As Image = mypb.Image
         mypb.Image = CType(ImageBmp, Image)
+        If altesBild IsNot Nothing Then altesBild.Dispose()
     End Sub
 
     Sub FadenkreuzDyn(ByVal x As Short, ByVal y As Short, ByRef tx As NumericUpDown, ByRef ty As NumericUpDown, ByRef cp As Panel, ByRef cq As PictureBox)

@@ -179,7 +179,18 @@ Public Class RahmenTests
         Öffne(a)
         OhneMeldungen(Sub() R.m_Format_1.PerformClick())
         Assert.True(R.m_FotoAnpassen.Available)
-        OhneMeldungen(Sub() R.m_FotoAnpassen.PerformClick(), Sub(f) Knopf(f, "Ausführen_B").PerformClick())
+        ' Each repaint of the preview releases the scaled picture of the one before.
+        Dim vorige As New List(Of Bitmap)
+        OhneMeldungen(Sub() R.m_FotoAnpassen.PerformClick(),
+                      Sub(f)
+                          Dim feld = GetType(FotoAnpassen).GetField("B2", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                          For i As Integer = 1 To 2
+                              f.Controls.Find("Bild", True)(0).Refresh()
+                              vorige.Add(CType(feld.GetValue(f), Bitmap))
+                          Next
+                          Knopf(f, "Ausführen_B").PerformClick()
+                      End Sub)
+        Assert.Throws(Of ArgumentException)(Function() vorige(0).Width)
         Using b As New Bitmap(a & "pictures/B001.jpg")
             Assert.Equal(New Size(2731, 1536), b.Size)
         End Using
