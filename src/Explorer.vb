@@ -52,6 +52,8 @@ Public Class Explorer
     ''' restarted through iWork.
     ''' </summary>
     Private WorkStart As Boolean = False 'True nach dem ersten Start des Workers
+    ''' <summary>Held by the worker for one pass and by VB_AfterSelect while it rebuilds the arrays.</summary>
+    Private ReadOnly ArrayLock As New Object
 
 
     ' Bilderimport
@@ -228,7 +230,7 @@ Public Class Explorer
         If Not ladenok Then Exit Sub
         If Not VB.pathOk Then
             AnzImg = 0
-            Ex.Controls.Clear()
+            ControlsFreigeben(Ex)
             Exit Sub
         End If
 
@@ -251,7 +253,9 @@ Public Class Explorer
                 IMGPfad = VB.treepath
             End If
             IMGDir = New DirectoryInfo(IMGPfad)
-            FiltereDateien()            ' erstellt Array IFlA
+            SyncLock ArrayLock
+                FiltereDateien()            ' erstellt Array IFlA
+            End SyncLock
             ' nochmals prüfen
             If AnzImg = 0 Then
                 If deutsch Then
@@ -261,7 +265,7 @@ Public Class Explorer
                 End If
                 Protokoll.WindowState = FormWindowState.Normal
                 Console.Beep(1000, 200)
-                Ex.Controls.Clear()
+                ControlsFreigeben(Ex)
                 ZeigeHinweis = False
                 Ex.Invalidate()
                 Exit Sub
@@ -270,7 +274,7 @@ Public Class Explorer
             ' painted. AnzImg = 0 keeps Resize from building a layout.
             If AnzImg > SubNodeSize Then
                 AnzImg = 0
-                Ex.Controls.Clear()
+                ControlsFreigeben(Ex)
                 ' Beim erneuten Call kehrt er zu diesem Punkt zurück
                 VB.ÖffneKnoten()
                 ZeigeHinweis = True
@@ -341,6 +345,10 @@ Public Class Explorer
         drawFormat.Alignment = StringAlignment.Center
         Dim drawBrush As New SolidBrush(Color.DimGray)
         grafik.DrawString(Kom, comicFont, drawBrush, xmitte, ymitte, drawFormat)
+        drawBrush.Dispose()
+        drawFormat.Dispose()
+        comicFont.Dispose()
+        grafik.Dispose()
     End Sub
 
 
@@ -462,7 +470,7 @@ Public Class Explorer
 
         Try
             ' Parameter
-            Ex.Controls.Clear()
+            ControlsFreigeben(Ex)
             ' At least one column, so the division for ZeiAll never divides by zero.
             If Ex.ClientSize.Width - SBW < WZelle Then            ' Spalten
                 Spalten = 1
@@ -786,18 +794,21 @@ Fuellen_jetzt:
                 Try
 
                     ' Bounds are checked on every pass because AnzImg and the arrays change
-                    ' whenever another directory is chosen.
-                    If iWork >= 0 And iWork < AnzImg Then
-                        ' Slots already filled, for example by GenerateCells, are skipped.
-                        If IMGA(iWork) Is Nothing Then
-                            IMGA(iWork) = GetThumb(IFlA(iWork).FullName)
-                            zWork += 1
+                    ' whenever another directory is chosen. A pass holds ArrayLock, so
+                    ' VB_AfterSelect rebuilds the arrays only between two passes.
+                    SyncLock ArrayLock
+                        If iWork >= 0 And iWork < AnzImg Then
+                            ' Slots already filled, for example by GenerateCells, are skipped.
+                            If IMGA(iWork) Is Nothing Then
+                                IMGA(iWork) = GetThumb(IFlA(iWork).FullName)
+                                zWork += 1
+                            End If
+                            iWork += 1
+                        Else
+                            WorkerState("Fin bei " & zWork & " / " & AnzImg - 1)
+                            WorkerSleep = True
                         End If
-                        iWork += 1
-                    Else
-                        WorkerState("Fin bei " & zWork & " / " & AnzImg - 1)
-                        WorkerSleep = True
-                    End If
+                    End SyncLock
                 Catch exc As Exception
                     If deutsch Then
                         Kom = "Fehler im Worker bei Index " & iWork & vbCrLf & exc.Message
@@ -880,6 +891,7 @@ Fuellen_jetzt:
                                     Nothing, _
                                            IntPtr.Zero), Bitmap)
                 g.DrawImage(Kleinbild, New Point(ho, vo))
+                Kleinbild.Dispose()
             End If
 
             ' A copy is returned, because ThumbBild is disposed below. The cleanup runs after both
@@ -1058,7 +1070,9 @@ Fuellen_jetzt:
                     For i = 0 To AnzImg - 1
                         IMGMark(i) = False                              ' True/False
                     Next
-                    For i = iFirst To iLast
+                    ' All images, not only iFirst..iLast: a cell a partial last row left behind
+                    ' keeps an index outside that range and comes back into view when scrolling up.
+                    For i = 0 To AnzImg - 1
                         If i >= 0 And i <= AnzImg - 1 Then
                             DeMarkOne(ZvonI(i))
                         Else
@@ -1102,9 +1116,10 @@ Fuellen_jetzt:
                         AnzahlMark = iLastM - iFirstM + 1
                         For j = 0 To AnzImg - 1
                             IMGMark(j) = j >= iFirstM And j <= iLastM
-                            ' Only cells in the shown range are recoloured. Other marks live in
-                            ' IMGMark, and ShiftLine applies them when it recycles a cell.
-                            If j >= iFirst And j <= iLast Then
+                            ' Every image that has a cell is recoloured, also one a partial last
+                            ' row left outside iFirst..iLast. Other marks live in IMGMark, and
+                            ' ShiftLine applies them when it recycles a cell.
+                            If ZvonI(j) IsNot Nothing Then
                                 Z = ZvonI(j)
                                 If IMGMark(j) Then MarkOne(Z) Else DeMarkOne(Z)
                             End If

@@ -40,7 +40,7 @@ Public Class ImportBildExp
     ''' <summary>
     ''' Shift-click range bounds; -1 means none.
     ''' </summary>
-    Dim iFirst, iLast As Integer
+    Dim iFirst As Integer = -1, iLast As Integer = -1
     Dim Abbrechen As Boolean = False
     Private Const curhelp As String = "7.1."
     Private Const BFaktor As Integer = 2
@@ -254,7 +254,7 @@ Public Class ImportBildExp
         Dim Dateien1() As System.IO.FileInfo
         ' One-shot: stopped on its first tick.
         Timer1.Stop()
-        Ex.Controls.Clear()
+        ControlsFreigeben(Ex)
 
 
         If VB.NodeTag = "F" Then 'es ist ein Wertebereich gewählt
@@ -288,7 +288,7 @@ Public Class ImportBildExp
         ' New arrays drop the thumbnails and marks of the previous folder.
         ReDim IMG(ANZ - 1)
         ReDim IMGMark(ANZ - 1)
-        iLast = -1
+        iFirst = -1 : iLast = -1
 
         Parameter.Refresh()
 
@@ -494,7 +494,7 @@ Public Class ImportBildExp
         Dim Z As Integer      'ab 1 hochlaufend
 
         Try
-            Ex.Controls.Clear()
+            ControlsFreigeben(Ex)
             ' -1 differs from any start index the worker computes forward, so it restarts from
             ' IIO.
             NWorker = -1
@@ -792,6 +792,7 @@ gehraus:
                 Dim bmt As Bitmap = _
                     bmd.GetThumbnailImage(CInt(rat * WT), CInt(rat * HT), Nothing, IntPtr.Zero)
                 FR.DrawImage(bmt, New Point(X, Y))                                         'Alternative 2
+                bmt.Dispose()
             End If
 
             ' A clone is returned because bm is disposed below.

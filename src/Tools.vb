@@ -124,6 +124,15 @@ Public Module Tools
         Return Environment.GetFolderPath(Environment.SpecialFolder.UserProfile)
     End Function
 
+    ''' <summary>Removes the child controls and disposes them, so their window handles are freed.</summary>
+    Public Sub ControlsFreigeben(ByVal c As Control)
+        Dim alte() As Control = c.Controls.Cast(Of Control).ToArray
+        c.Controls.Clear()
+        For Each alt As Control In alte
+            alt.Dispose()
+        Next
+    End Sub
+
     Public Sub FlushMemory()
         GC.Collect()
         GC.WaitForPendingFinalizers()

@@ -90,6 +90,66 @@ Public Class ImportTests
         Assert.False(File.Exists(a & "pictures/B007.jpg"))
     End Sub
 
+    ''' <summary>
+    ''' A plain click after scrolling to a partial last row also clears the mark of a cell that row
+    ''' left behind; a new layout releases the cells it replaces.
+    ''' </summary>
+    <Fact>
+    Public Sub ExplorerEinfacherKlickNachDemRollenUndNeuesLayout()
+        Öffne(BeispielKopie())
+        Einstellen("TreePathExp", BSlash(Quelle(1, 40, 30)))
+        Einstellen("TreeTypExp", "N")
+        Einstellen("RectWahlExp", "0;0;1000;640")
+        ExpVar = "Rollen"
+        R.m_BildimportExp.PerformClick()
+        Dim ex As Explorer = LORVORIA.My.MyProject.Forms.Explorer
+        Dim feld = Function(name As String) CInt(GetType(Explorer).GetField(name, Privat).GetValue(ex))
+        Dim zelle = Function(i As Integer) CType(ex.SC.Panel2.Controls("Z" & i.ToString("0000")), Zelle)
+        Dim klick = Sub(z As Zelle) GetType(Explorer).GetMethod("MarkiereKomplex", Privat).Invoke(ex, {z})
+        ' Two rows more than the cells hold, the last with one picture.
+        Dim sp As Integer = feld("Spalten")
+        Dim n As Integer = sp * (feld("ZeiPlus") + 1) + 1
+        ex.VB.treepath = BSlash(Quelle(n, 40, 30))
+        ex.VB.Splitten()
+        Dim bis As Date = Now.AddSeconds(20)
+        While Now < bis AndAlso (zelle(sp + 1) Is Nothing OrElse zelle(sp + 1).LB.Text = "")
+            Application.DoEvents()
+        End While
+        Dim zurueck As Zelle = zelle(sp + 1)
+        klick(zurueck)
+        ex.SC.Panel2.AutoScrollPosition = New Point(0, 2 * HZelle + 1)
+        GetType(Explorer).GetMethod("Ex_Scroll", Privat).Invoke(ex, {ex.SC.Panel2, New ScrollEventArgs(ScrollEventType.ThumbPosition, 0, 1)})
+        Assert.Equal(2 * sp, feld("iFirst"))
+        klick(zelle(n - 1))
+        Assert.Equal(Color.Ivory, zurueck.BackColor)
+        ex.NewLayout()
+        Assert.True(zurueck.IsDisposed)
+        Assert.Equal(WPic, zelle(0).PB.BackgroundImage.Width)
+        ex.Close()
+    End Sub
+
+    ''' <summary>A Shift click with no plain click before it marks nothing; a new layout releases the cells it replaces.</summary>
+    <Fact>
+    Public Sub ImportBildExpShiftKlickOhneAnkerUndNeuesLayout()
+        Öffne(BeispielKopie())
+        Path_Ein = BSlash(Quelle(3, 40, 30))
+        ExpVar = "Zeilen"
+        R.m_BildimportExp.PerformClick()
+        Dim ie As ImportBildExp = LORVORIA.My.MyProject.Forms.ImportBildExp
+        Dim zelle = Function(i As Integer) CType(ie.SC.Panel2.Controls("Z" & i.ToString("0000")), Zelle)
+        Dim bis As Date = Now.AddSeconds(20)
+        While Now < bis AndAlso (zelle(3) Is Nothing OrElse zelle(3).Tag.ToString = "")
+            Application.DoEvents()
+        End While
+        GetType(ImportBildExp).GetField("FlagShft", Privat).SetValue(ie, True)
+        GetType(ImportBildExp).GetMethod("Markierung", Privat).Invoke(ie, {zelle(3)})
+        Assert.False(ie.Importieren_B.Enabled)
+        Dim alt As Zelle = zelle(1)
+        ie.NewLayout()
+        Assert.True(alt.IsDisposed)
+        ie.Close()
+    End Sub
+
     <Fact>
     Public Sub ImportBildExpLaesstSichSchliessen()
         Öffne(BeispielKopie())
