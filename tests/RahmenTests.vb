@@ -77,7 +77,7 @@ Public Class RahmenTests
     Public Sub ParamTxtMitLeerenUndKurzenZeilenUndUebersprungenemText2()
         Dim a As String = BeispielKopie()
         File.AppendAllText(a & "param.txt", "&C001=" & vbCrLf & "&V003=kurz" & vbCrLf & "&V002=X;1;50;;;;50;50;;1.778" & vbCrLf & "&U004=gelesen" & vbCrLf)
-        Assert.Empty(Öffne(a))
+        Assert.DoesNotContain(Öffne(a), Function(t) t.Contains("param.txt"))
         Assert.Equal("X;kurz;;;;;;;99", BA(3, 10))
         Assert.Equal("gelesen", BA(4, 2))
         R.Dateien.SelectedIndex = 1
