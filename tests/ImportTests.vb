@@ -23,6 +23,14 @@ Public Class ImportTests
         Return ib
     End Function
 
+    ''' <summary>Lets the window work until fertig holds (the background worker makes the thumbnails), 20 s at most.</summary>
+    Private Sub Warte(ByVal fertig As Func(Of Boolean))
+        Dim bis As Date = Now.AddSeconds(20)
+        While Now < bis AndAlso Not fertig()
+            Application.DoEvents()
+        End While
+    End Sub
+
     <Fact>
     Public Sub ListeHaengtZweiBegrenzteBilderAn()
         Dim a As String = BeispielKopie()
@@ -73,11 +81,7 @@ Public Class ImportTests
         R.m_BildimportExp.PerformClick()
         Dim ex As Explorer = LORVORIA.My.MyProject.Forms.Explorer
         Dim zelle = Function(i As Integer) CType(ex.SC.Panel2.Controls("Z" & i.ToString("0000")), Zelle)
-        ' The thumbnails are made by the background worker.
-        Dim bis As Date = Now.AddSeconds(20)
-        While Now < bis AndAlso (zelle(1) Is Nothing OrElse zelle(1).LB.Text = "")
-            Application.DoEvents()
-        End While
+        Warte(Function() zelle(1) IsNot Nothing AndAlso zelle(1).LB.Text <> "")
         Auslösen(zelle(0).PB, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
         ' A click with Shift held marks the range from the first one.
         GetType(Explorer).GetField("FlagShft", Privat).SetValue(ex, True)
@@ -111,10 +115,7 @@ Public Class ImportTests
         Dim n As Integer = sp * (feld("ZeiPlus") + 1) + 1
         ex.VB.treepath = BSlash(Quelle(n, 40, 30))
         ex.VB.Splitten()
-        Dim bis As Date = Now.AddSeconds(20)
-        While Now < bis AndAlso (zelle(sp + 1) Is Nothing OrElse zelle(sp + 1).LB.Text = "")
-            Application.DoEvents()
-        End While
+        Warte(Function() zelle(sp + 1) IsNot Nothing AndAlso zelle(sp + 1).LB.Text <> "")
         Dim zurueck As Zelle = zelle(sp + 1)
         klick(zurueck)
         ex.SC.Panel2.AutoScrollPosition = New Point(0, 2 * HZelle + 1)
@@ -137,10 +138,7 @@ Public Class ImportTests
         R.m_BildimportExp.PerformClick()
         Dim ie As ImportBildExp = LORVORIA.My.MyProject.Forms.ImportBildExp
         Dim zelle = Function(i As Integer) CType(ie.SC.Panel2.Controls("Z" & i.ToString("0000")), Zelle)
-        Dim bis As Date = Now.AddSeconds(20)
-        While Now < bis AndAlso (zelle(3) Is Nothing OrElse zelle(3).Tag.ToString = "")
-            Application.DoEvents()
-        End While
+        Warte(Function() zelle(3) IsNot Nothing AndAlso zelle(3).Tag.ToString <> "")
         GetType(ImportBildExp).GetField("FlagShft", Privat).SetValue(ie, True)
         GetType(ImportBildExp).GetMethod("Markierung", Privat).Invoke(ie, {zelle(3)})
         Assert.False(ie.Importieren_B.Enabled)
