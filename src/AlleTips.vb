@@ -1,6 +1,6 @@
 ''' <summary>
 ''' "Tips": all tip texts of the program in the current language, read-only. The tips are
-''' Rahmen's TB1TextDE/TB1TextEN (set in Rahmen.3.vb SpracheAnpassen); empty ones are left out.
+''' Rahmen's TB1TextDE/TB1TextEN (set in Rahmen.Bildwechsel.vb SpracheAnpassen); empty ones are left out.
 ''' </summary>
 Public Class AlleTips
 

@@ -4,7 +4,7 @@ Namespace PBBild
 
     ''' <summary>
     ''' Vorschaubild "Bild" auf Rahmen. Über das Bild (StretchImage) werden die Umrisse der
-    ''' Zusatzflächen gezeichnet, die ZeichneAllRectsBild (Rahmen.4.vb) in drawrect1..9 ablegt und
+    ''' Zusatzflächen gezeichnet, die ZeichneAllRectsBild (Rahmen.Zeichnen.vb) in drawrect1..9 ablegt und
     ''' mit zeigrect1..9 einschaltet. Die Rechtecke beziehen sich auf die obere linke Ecke des
     ''' Bildrahmens: in XGA der ganze 4:3-Client, in HDTV (zeigcut) das 16:9-Band in voller Breite,
     ''' das um vertpos (in Zeilen von 768) verschoben ist.

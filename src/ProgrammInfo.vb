@@ -1,6 +1,6 @@
 ''' <summary>
 ''' "Info": program name, version and the licence state (picture limit from LIZVAR, web show
-''' from LIZWEB). Shows only; nothing is read afterwards (Rahmen.7.vb m_Info_Click).
+''' from LIZWEB). Shows only; nothing is read afterwards (Rahmen.Menu.vb m_Info_Click).
 ''' </summary>
 Public Class ProgrammInfo
 

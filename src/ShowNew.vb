@@ -8,7 +8,7 @@ Imports System.IO
 ''' </summary>
 Public Class ShowNew
 
-    ' Die Ordner jeder Bildshow; Bereinigen (Rahmen.7.vb) listet animations, sounds und fscommand
+    ' Die Ordner jeder Bildshow; Bereinigen (Rahmen.Menu.vb) listet animations, sounds und fscommand
     ' und setzt voraus, dass es sie gibt.
     Private ReadOnly Unterordner() As String = {"pictures", "animations", "sounds", "fscommand"}
 
