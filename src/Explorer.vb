@@ -330,8 +330,7 @@ Public Class Explorer
             Kom = "Use the virtual subdirectories" & vbCrLf & "to improve the effectiveness"
         End If
 
-        Dim RaaInfo As IntPtr = Ex.Handle
-        Dim grafik As Graphics = Graphics.FromHwnd(RaaInfo)
+        Dim grafik As Graphics = Graphics.FromHwnd(Ex.Handle)
         grafik.PageUnit = GraphicsUnit.Pixel
         grafik.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
         grafik.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.AntiAlias
@@ -339,15 +338,15 @@ Public Class Explorer
         Dim ymitte As Single = 0.5 * Ex.ClientSize.Height
         Const MyFont As String = "Microsoft Sans Serif"              ' sicherer
         Dim MyFontstyle As FontStyle = FontStyle.Bold
-        Dim comicFont As New Font(MyFont, 16, MyFontstyle)
+        Dim drawFont As New Font(MyFont, 16, MyFontstyle)
         Dim drawFormat As New StringFormat()
         drawFormat.LineAlignment = StringAlignment.Center
         drawFormat.Alignment = StringAlignment.Center
         Dim drawBrush As New SolidBrush(Color.DimGray)
-        grafik.DrawString(Kom, comicFont, drawBrush, xmitte, ymitte, drawFormat)
+        grafik.DrawString(Kom, drawFont, drawBrush, xmitte, ymitte, drawFormat)
         drawBrush.Dispose()
         drawFormat.Dispose()
-        comicFont.Dispose()
+        drawFont.Dispose()
         grafik.Dispose()
     End Sub
 
@@ -378,12 +377,12 @@ Public Class Explorer
         Dateien.Items.Clear()
         Select Case VB.treetyp
             Case "V"
-                Dim CHARTEILER As String() = VB.treepath.Split("\")
+                Dim teile As String() = VB.treepath.Split("\")
                 ' treepath ends with "\", so the last element is empty and the folder name is the
                 ' second to last.
-                Dim aa As String = CHARTEILER(CHARTEILER.Length - 2)    'der letzte kann wegen des abschließenden \ leer sein
-                VonZ = CInt(aa.Substring(5, 4))
-                BisZ = CInt(aa.Substring(10, 4))
+                Dim ordner As String = teile(teile.Length - 2)    'der letzte kann wegen des abschließenden \ leer sein
+                VonZ = CInt(ordner.Substring(5, 4))
+                BisZ = CInt(ordner.Substring(10, 4))
                 AnzZ = BisZ - VonZ
                 ' AnzZ as the upper bound gives BisZ - VonZ + 1 slots, exactly as many as the loop
                 ' below fills.
@@ -439,7 +438,7 @@ Public Class Explorer
                 WPic = 64
                 HPic = 48
                 HLab = 14
-                ZLab = AbstandOben
+                ZLab = 10
                 FSize = 7
             Case "2"
                 WPic = 100
@@ -745,12 +744,12 @@ Fuellen_jetzt:
     ''' then ignores clicks on it.
     ''' </summary>
     Private Function ImageReady(ByVal i As Integer) As Boolean
-        Dim Z As Integer = 0
+        Dim versuche As Integer = 0
         ImageReady = False
         Do
             If IMGA(i) Is Nothing Then
-                If Z < 200 Then
-                    Z += 1
+                If versuche < 200 Then
+                    versuche += 1
                     Thread.Sleep(25)
                 Else
                     Exit Do
@@ -841,17 +840,16 @@ Fuellen_jetzt:
     Private Function GetThumb(ByVal ImagePath As String) As Image
 
 
-        Dim Adresse As FileStream = Nothing
+        Dim fs As FileStream = Nothing
         Dim OriginalBild As Bitmap = Nothing
         Dim ThumbBild As Bitmap = Nothing
         Dim g As Graphics = Nothing
 
-        Dim cloRaum As Rectangle = New Rectangle
 
 
         Try
-            Adresse = New FileStream(ImagePath, FileMode.Open, FileAccess.Read, FileShare.Read)
-            OriginalBild = CType(Bitmap.FromStream(Adresse, False, False), Bitmap)
+            fs = New FileStream(ImagePath, FileMode.Open, FileAccess.Read, FileShare.Read)
+            OriginalBild = CType(Bitmap.FromStream(fs, False, False), Bitmap)
             OriginalBild = FotoAusrichten(OriginalBild)
         Catch
             ' An unreadable file yields the ThumbErr resource, which is then scaled like a photo.
@@ -921,9 +919,9 @@ Fuellen_jetzt:
             g.Dispose()
             g = Nothing
         End If
-        If Not Adresse Is Nothing Then
-            Adresse.Close()
-            Adresse.Dispose()
+        If Not fs Is Nothing Then
+            fs.Close()
+            fs.Dispose()
         End If
 
 
@@ -944,7 +942,7 @@ Fuellen_jetzt:
         End If
     End Sub
 
-    Private Sub ImportExpNeu_ResizeBegin(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeBegin
+    Private Sub Me_ResizeBegin(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeBegin
         Winstate = Me.WindowState
     End Sub
 
@@ -1017,7 +1015,7 @@ Fuellen_jetzt:
 
         ' An empty label means the thumbnail is not ready or timed out, and such cells cannot be
         ' marked.
-        If Z.LB.Text.ToString = "" Then Exit Sub
+        If Z.LB.Text = "" Then Exit Sub
 
 
         ' Only a cell lying fully inside the visible panel height reacts.
@@ -1217,11 +1215,11 @@ Fuellen_jetzt:
     ''' and for any index no current cell carries.
     ''' </summary>
     Private Function ZvonI(ByVal i As Integer) As Zelle
-        Dim Z As String
-        Z = Zellname(i)
+        Dim zname As String
+        zname = Zellname(i)
         If i >= 0 And i <= AnzImg - 1 Then
 
-            Return CType(Ex.Controls(Z), Zelle)
+            Return CType(Ex.Controls(zname), Zelle)
         End If
 
         Return Nothing
@@ -1316,12 +1314,12 @@ Fuellen_jetzt:
                 altname = NormalPath & datei
                 endung = LCase(Path.GetExtension(datei))
                 neuname = bildverzeichnis & Bildname(Ende) & endung   ' Die neue Dateibezeichnung
-                SaveSkalJPEG(Begrenzen.Checked, PB, MPLimit.Text, CStr(Kompression.Value), altname, neuname)
+                SaveSkalJPEG(Begrenzen.Checked, PB, MPLimit.Text, Kompression.Value, altname, neuname)
                 Fortschritt.Text = j & "/" & Anz & "     " & datei
                 Fortschritt.Refresh()
                 Rahmen.ClearZeileBA(Ende)
                 ' Column 0 of a BA row holds the id, e.g. 41 gives "B041".
-                BA(Ende, 0) = "B" & Ende.ToString("000")
+                BA(Ende, 0) = "B" & Ende.ToString(Format000)
 
             Next
             If Anz > 0 Then
@@ -1411,7 +1409,7 @@ Fuellen_jetzt:
                 Neuindex = Altindex + Anz
                 dateiname = Bildname(Altindex) & endung
                 altname = bildverzeichnis & dateiname
-                neuname = Stuff(dateiname, 1, 4, Bildname(Neuindex).ToString)
+                neuname = Stuff(dateiname, 1, 4, Bildname(Neuindex))
                 ' RenameFile takes only the new file name, not a path, so neuname carries no
                 ' folder here.
                 My.Computer.FileSystem.RenameFile(altname, neuname)
@@ -1433,7 +1431,7 @@ Fuellen_jetzt:
                 Fortschritt.Refresh()
                 altname = NormalPath & dateiname
                 neuname = bildverzeichnis & Bildname(Neuindex) & endung
-                SaveSkalJPEG(Begrenzen.Checked, PB, MPLimit.Text, CStr(Kompression.Value), altname, neuname)
+                SaveSkalJPEG(Begrenzen.Checked, PB, MPLimit.Text, Kompression.Value, altname, neuname)
                 Fortschritt.Text = i & "/" & Anz & "     " & dateiname
                 Fortschritt.Refresh()
                 ' Kopieren kann bleiben, Bearbeitung der Anzeige
@@ -1443,7 +1441,7 @@ Fuellen_jetzt:
             Next
             ' Renumbers the ids of all Limit = ZIA + Anz rows, e.g. 13 gives "B013".
             For i = 1 To Limit
-                BA(i, 0) = "B" & i.ToString("000")
+                BA(i, 0) = "B" & i.ToString(Format000)
             Next
 
             With Rahmen
@@ -1504,7 +1502,7 @@ Fuellen_jetzt:
             dat = Path.GetFileNameWithoutExtension(neuname)
 
             ' Bildimport in den Rahmen
-            SaveSkalJPEG(Begrenzen.Checked, PB, MPLimit.Text, CStr(Kompression.Value), altname, neuname)
+            SaveSkalJPEG(Begrenzen.Checked, PB, MPLimit.Text, Kompression.Value, altname, neuname)
             Fortschritt.Text = 1 & "/" & 1 & "     " & datei
             Fortschritt.Refresh()
 
@@ -1580,7 +1578,7 @@ Fuellen_jetzt:
         Worker.Dispose()
     End Sub
 
-    Private Sub ImportExpNeu_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Me_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Rahmen.Focus()              'Veranlasst zur Thumbaktualisierung
 
     End Sub

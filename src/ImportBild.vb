@@ -296,7 +296,7 @@ Friend Class ImportBild
                 ' value.
                 quellname = Bildname(n) & endung
                 altname = bildverzeichnis & quellname
-                neuname = Stuff(quellname, 1, 4, Bildname(zielnr).ToString)
+                neuname = Stuff(quellname, 1, 4, Bildname(zielnr))
                 ' RenameFile takes a bare file name as its second argument, not a path, so neuname
                 ' must stay a name inside bildverzeichnis.
                 My.Computer.FileSystem.RenameFile(altname, neuname)
@@ -349,7 +349,7 @@ Friend Class ImportBild
 
     Private Sub Ersetzen_Click() Handles Ersetzen.Click
         Dim n As Integer = 0
-        Dim zielname As String
+        Dim quellname As String
         Dim i As Integer
         Dim i1 As Integer
         Dim anzeigename As String
@@ -370,17 +370,17 @@ Friend Class ImportBild
             Anfügen.Enabled = False
             Einfügen.Enabled = False
             Ersetzen.Enabled = False
-            zielname = DL.Dateien.Items(i).ToString
+            quellname = DL.Dateien.Items(i).ToString
             altname = DL.treepath & DL.Dateien.Items(i).ToString
             neuname = bildverzeichnis & Bildname(i1) & endung
             anzeigename = Path.GetFileNameWithoutExtension(neuname)
             ' This writes over the existing file for picture i1. No renumbering takes place, so
             ' the picture count is unchanged.
             SaveSkalJPEG(Begrenzen.Checked, PB, MPLimit.Text, Kompression.Value, altname, neuname)
-            Label2.Text = 1 & "/" & 1 & "     " & zielname
+            Label2.Text = 1 & "/" & 1 & "     " & quellname
             Label2.Refresh()
             Rahmen.DateienRefresh()
-            Rahmen.Dateien.SetSelected(CType(i1 - 1, Integer), True)
+            Rahmen.Dateien.SetSelected(i1 - 1, True)
             If deutsch Then
                 kom = "Ersetzen " & anzeigename & " durch " & altname
             Else

@@ -197,7 +197,6 @@ Public Class ImportBildExp
         ' SelectedIndex + 1 is the 1-based number of the picture selected in Rahmen, so inserting
         ' goes after it and replacing targets it.
         I = Rahmen.Dateien.SelectedIndex + 1
-        ' *** Änderung: Syntaxverbesserung ***
         BildNr1.Text = CStr(I)
         BildNr2.Text = CStr(I)
 
@@ -270,7 +269,6 @@ Public Class ImportBildExp
             Next
         Else ' nur eine Bildesnummer
             ANZ = IMGDir.GetFiles("*.jpg").Length
-            ' *** Änderung ***
             If ANZ > 0 Then
                 ReDim IMGFls(ANZ - 1)
                 IMGFls = IMGDir.GetFiles("*.jpg")
@@ -461,7 +459,6 @@ Public Class ImportBildExp
             SC.Width = ClientSize.Width - Rand.Width
 
             ' abhängig von Panelgröße die Anzahl der Spalten  und Zeilen ermitteln
-            ' R1:
             ' rechnen auf Basis der Bildschirmmitte (Existenz der Menüzeile vorausgesetzt???)
             Spalten = CInt(IIf(Ex.Width < WZelle, 1, Ex.Width \ WZelle)) 'Solldaten Sichtbarkeit
             HeiExp = Ex.Height 'Bereinigung wenn eingefügt wurde
@@ -593,7 +590,6 @@ Public Class ImportBildExp
                     Z.PB.Image = IMG(i)
 
                     Dim s As String = IMGFls(i).Name
-                    ' *** Neu: Tooltip ***
                     ToolTipLabel.SetToolTip(Z, s)
 
                     ' Keeps the end of the name so the number and extension stay visible. With
@@ -692,7 +688,7 @@ gehraus:
                     ' IIO 40 with 20 cells loads indices 40 to 79. Backward, loading stops below
                     ' IIO. Outside that window, or past the ends of the list, the worker sleeps
                     ' until a scroll clears WorkerSleep.
-                    If InBereich(datei, IIO, IIO + 2 * Zellen - 1) Then
+                    If InBereich(datei, IIO, IIO + BFaktor * Zellen - 1) Then
                         If datei >= 0 And datei <= ANZ - 1 Then
                             ' Each thumbnail is made once per folder, so scrolling back over
                             ' images already loaded costs nothing.
@@ -863,11 +859,11 @@ gehraus:
         If DoResize Then
             ' The previous rectangle is read before RectWahlExp is overwritten, to detect a real
             ' size change.
-            Dim neu() As String = RectWahlExp.Split(CChar(";"))
+            Dim RectAlt() As String = RectWahlExp.Split(CChar(";"))
             RectWahlExp = CStr(Left) & ";" & CStr(Top) & ";" & CStr(Width) & ";" & CStr(Height)
 
             'Wenn eine Größenänderung effektiv stattgefunden hat
-            If ladenok AndAlso (CInt(neu(2)) <> Width Or CInt(neu(3)) <> Height) Then
+            If ladenok AndAlso (CInt(RectAlt(2)) <> Width Or CInt(RectAlt(3)) <> Height) Then
                 NewLayout()
             End If
 
@@ -998,7 +994,7 @@ gehraus:
     End Sub
 
 
-    ' Zelleninhalt aus Bildnummer der Datei holen
+    ' Bildnummer aus Zelleninhalt holen
     Private Function ImagevonZelle(ByVal Z As Zelle) As Integer
         Dim i As Integer
 
@@ -1011,7 +1007,7 @@ gehraus:
     End Function
 
 
-    ' Bildnummer aus Zelleninhalt holen
+    ' Zelleninhalt aus Bildnummer der Datei holen
     Private Function ZellevonImage(ByVal i As Integer) As Zelle
         Dim n As Integer
         Dim Z As Zelle = Nothing
@@ -1111,12 +1107,11 @@ gehraus:
                 endung = LCase(IO.Path.GetExtension(fname))
 
                 neuname = BildVerzeichnis & Tools.Bildname(ziel) & endung
-                ' *** Geänderter Kopiervorgang ***
-                SaveSkalJPEG(Begrenzen.Checked, PB, MPLimit.Text, CStr(Kompression.Value), altname, neuname)
+                SaveSkalJPEG(Begrenzen.Checked, PB, MPLimit.Text, Kompression.Value, altname, neuname)
                 Label2.Text = CStr(I) & "/" & CStr(AZ) & "     " & fname
                 Label2.Refresh()
                 Rahmen.ClearZeileBA(ziel) 'leert die Bildzeile
-                BA(ziel, 0) = "B" & ziel.ToString("000")
+                BA(ziel, 0) = "B" & ziel.ToString(Format000)
             Next index
 
             'Rahmen aktualisieren
@@ -1198,7 +1193,7 @@ gehraus:
                 i0 = n + AZ
                 fname = Tools.Bildname(n) & endung
                 altname = BildVerzeichnis & fname
-                neuname = Tools.Stuff(fname, 1, 4, Tools.Bildname(i0).ToString)
+                neuname = Tools.Stuff(fname, 1, 4, Tools.Bildname(i0))
                 My.Computer.FileSystem.RenameFile(altname, neuname)
                 For i1 = 1 To 15
                     ' Columns 1 to 15 of BA move with their file; column 0 is rebuilt for all rows
@@ -1216,7 +1211,7 @@ gehraus:
                 altname = VB.treepath & fname
                 neuname = BildVerzeichnis & Tools.Bildname(i0) & endung
 
-                SaveSkalJPEG(Begrenzen.Checked, PB, MPLimit.Text, CStr(Kompression.Value), altname, neuname)
+                SaveSkalJPEG(Begrenzen.Checked, PB, MPLimit.Text, Kompression.Value, altname, neuname)
                 Label2.Text = CStr(I) & "/" & CStr(AZ) & "     " & fname : Label2.Refresh()
                 Rahmen.ClearZeileBA(i0) 'leert die Bildzeile
             Next
@@ -1224,7 +1219,7 @@ gehraus:
             ' BA[0,x] überschreiben
             For I = 1 To ZL
                 ' Column 0 holds "B" plus a three-digit number, e.g. "B007".
-                BA(I, 0) = "B" & I.ToString("000")
+                BA(I, 0) = "B" & I.ToString(Format000)
             Next
 
             With Rahmen
@@ -1270,10 +1265,8 @@ gehraus:
             neuname = BildVerzeichnis & Tools.Bildname(index) & endung
             bildname = IO.Path.GetFileNameWithoutExtension(neuname)
 
-            ' *** Geänderter Kopiervorgang ***
-            SaveSkalJPEG(Begrenzen.Checked, PB, MPLimit.Text, CStr(Kompression.Value), altname, neuname)
+            SaveSkalJPEG(Begrenzen.Checked, PB, MPLimit.Text, Kompression.Value, altname, neuname)
             Label2.Text = CStr(1) & "/" & CStr(1) & "     " & fname
-            ' *** Neu: Sofortige Darstellung der Änderung ***
             Label2.Refresh()
             Rahmen.DateienRefresh()
             ' BildNr2 is 1-based and SetSelected 0-based.
@@ -1281,7 +1274,6 @@ gehraus:
 
             If deutsch Then Kom = "Ersetzen " & bildname & " durch " & altname _
             Else Kom = "Substitution " & bildname & " with " & altname
-            ' *** Neu: Protokollierung der Aktion ***
             PP(Kom, 0, "")
         Catch ex As Exception
             Rahmen.DateienRefresh()

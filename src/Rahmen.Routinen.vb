@@ -179,7 +179,7 @@ Partial Friend Class Rahmen
                     If v = "" Then Continue For
                     Dim k As String = keys.Substring(j - 1, 1)
                     If j = 11 And v.StartsWith("X;") Then k = "F" : v = v.Substring(2)
-                    PrintLine(datei, "&" & k & z.ToString("000") & "=" & v)
+                    PrintLine(datei, "&" & k & z.ToString(Format000) & "=" & v)
                 Next
             Next
             PrintLine(datei, "&Finish=J")
