@@ -109,7 +109,7 @@ Public Class Bildauswahl
         ' Once the number is found, each later entry moves one place left, so the last slot is the
         ' one dropped.
         For i = 0 To temp.Length - 1
-            If temp(i).ToString = bn Then
+            If temp(i) = bn Then
                 loeschpunkt = i
             End If
 

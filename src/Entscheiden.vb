@@ -3,7 +3,7 @@ Public Class Entscheiden
     Private Rahmengrafik As System.Drawing.Graphics
     Private Entscheidung As String
 
-    Private Sub MyDecision_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Entscheiden_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Centres over Rahmen, e.g. width 800 and dialog 340 give a Left offset of 230.
         Left = Rahmen.Left + CInt(0.5 * (Rahmen.Width - Width))
         Top = Rahmen.Top + CInt(0.5 * (Rahmen.Height - Height))

@@ -16,7 +16,7 @@ Public Class Position
         End Set
     End Property
 
-    Private Sub Dateiliste_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Position_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If deu Then
             ' Load runs after any earlier set of deutsch and replaces that caption with this
             ' shorter German text.
@@ -79,7 +79,7 @@ Public Class Position
     End Sub
 
     Public Sub Fadenkreuz(ByRef mypb As PictureBox)
-        Dim blackPen As New Pen(Color.Red, 3)
+        Dim redPen As New Pen(Color.Red, 3)
         Dim ImageBmp As New Bitmap(mypb.Width, mypb.Height)
         Dim DrawArea As Graphics = Graphics.FromImage(ImageBmp)
         ' Centre column and row of the marker; a 33-pixel marker gives 16.
@@ -87,12 +87,12 @@ Public Class Position
         Dim ya As Integer = mypb.ClientRectangle.Height - 1
         Dim xb As Integer = mypb.ClientRectangle.Width - 1
         Dim yb As Integer = 0.5 * (mypb.ClientRectangle.Height - 1)
-        DrawArea.DrawLine(blackPen, xa, 0, xa, ya)
-        DrawArea.DrawLine(blackPen, 0, yb, xb, yb)
+        DrawArea.DrawLine(redPen, xa, 0, xa, ya)
+        DrawArea.DrawLine(redPen, 0, yb, xb, yb)
         DrawArea.Dispose()
-        blackPen.Dispose()
+        redPen.Dispose()
         Dim altesBild As Image = mypb.Image
-        mypb.Image = CType(ImageBmp, Image)
+        mypb.Image = ImageBmp
         If altesBild IsNot Nothing Then altesBild.Dispose()
     End Sub
 
@@ -132,7 +132,7 @@ Public Class Position
 
         If cq.Left < -0.5 * ixbp + 1 Then cq.Left = -0.5 * ixbp + 1
         If cq.Top < -0.5 * iybp + 1 Then cq.Top = -0.5 * iybp + 1
-        If cq.Left > xb - 0.5 * ixbp + -1 Then cq.Left = xb - 0.5 * ixbp - 1
+        If cq.Left > xb - 0.5 * ixbp - 1 Then cq.Left = xb - 0.5 * ixbp - 1
         If cq.Top > yb - 0.5 * iybp - 1 Then cq.Top = yb - 0.5 * iybp - 1
         ' Inverse of the placement in FadenkreuzIni: Left 75 gives (75 + 16.5 + 1) * 100 / 185 =
         ' 50 before flooring.

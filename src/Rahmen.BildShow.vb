@@ -532,7 +532,7 @@ Partial Friend Class Rahmen
             End If
 
             Dim musterverzeichnis, aktverzeichnis, bilderverzeichnis, animverzeichnis, FScmdverzeichnis, Filename As String
-            Dim DtJok, Datei As String
+            Dim TxtVeraltet, TxtFehlt As String
             ' Template player files come from the Muster folder beside the program.
             musterverzeichnis = Tools.BSlash(My.Application.Info.DirectoryPath) & "Muster\" : aktverzeichnis = PathShow
             animverzeichnis = PathShow & "animations\"
@@ -544,58 +544,58 @@ Partial Friend Class Rahmen
             Dim Datei4 As String = "extApp.exe"
 
             If deutsch Then
-                DtJok = " veraltet: " : Datei = " fehlt"
+                TxtVeraltet = " veraltet: " : TxtFehlt = " fehlt"
             Else
-                DtJok = " older: " : Datei = " missing"
+                TxtVeraltet = " older: " : TxtFehlt = " missing"
             End If
-            Dim update As Boolean = True
+            Dim aktuell As Boolean = True
             ' Player prüfen, in jedem Bildshow
             ' prüfen, ob Player vorhanden
             ' prüfen, ob Player aktuell
             ' ggf. kopieren
             If File.Exists(aktverzeichnis & Filename) Then
                 Dim mustertm As Date = (FileDateTime(musterverzeichnis & Filename)) ' Standard Veränderungszeit
-                ' The update flag is inverted: it starts True and any player file that is missing
-                ' or older sets it False. The 5-second allowance keeps a copy whose time is only a
+                ' aktuell starts True, and any player file that is missing or older sets it
+                ' False. The 5-second allowance keeps a copy whose time is only a
                 ' few seconds behind from counting as outdated, e.g. a template 4 s newer than the
                 ' show copy passes.
-                Dim aktiontm As Date = CDate(FileDateTime(aktverzeichnis & Filename).AddSeconds(5))  ' Veränderungszeit
-                If mustertm > aktiontm Then update = False : PP(Filename & DtJok & mustertm.ToString & " > " & aktiontm.ToString, 0, "")
+                Dim aktiontm As Date = FileDateTime(aktverzeichnis & Filename).AddSeconds(5)  ' Veränderungszeit
+                If mustertm > aktiontm Then aktuell = False : PP(Filename & TxtVeraltet & mustertm.ToString & " > " & aktiontm.ToString, 0, "")
             Else
-                PP(Filename & Datei, 0, "") : update = False
+                PP(Filename & TxtFehlt, 0, "") : aktuell = False
             End If
             If File.Exists(aktverzeichnis & Datei1) Then
                 Dim mustertm As Date = (FileDateTime(musterverzeichnis & Datei1)) ' Standard Veränderungszeit
-                Dim aktiontm As Date = CDate(FileDateTime(aktverzeichnis & Datei1).AddSeconds(5))  ' Veränderungszeit
-                If mustertm > aktiontm Then update = False : PP(Datei1 & DtJok & mustertm.ToString & " > " & aktiontm.ToString, 0, "")
+                Dim aktiontm As Date = FileDateTime(aktverzeichnis & Datei1).AddSeconds(5)  ' Veränderungszeit
+                If mustertm > aktiontm Then aktuell = False : PP(Datei1 & TxtVeraltet & mustertm.ToString & " > " & aktiontm.ToString, 0, "")
             Else
-                PP(Datei1 & Datei, 0, "") : update = False
+                PP(Datei1 & TxtFehlt, 0, "") : aktuell = False
             End If
             If File.Exists(aktverzeichnis & Datei2) Then
                 Dim mustertm As Date = (FileDateTime(musterverzeichnis & Datei2)) ' Standard Veränderungszeit
-                Dim aktiontm As Date = CDate(FileDateTime(aktverzeichnis & Datei2).AddSeconds(5))  ' Veränderungszeit
-                If mustertm > aktiontm Then update = False : PP(Datei2 & DtJok & mustertm.ToString & " > " & aktiontm.ToString, 0, "")
+                Dim aktiontm As Date = FileDateTime(aktverzeichnis & Datei2).AddSeconds(5)  ' Veränderungszeit
+                If mustertm > aktiontm Then aktuell = False : PP(Datei2 & TxtVeraltet & mustertm.ToString & " > " & aktiontm.ToString, 0, "")
             Else
-                PP(Datei2 & Datei, 0, "") : update = False
+                PP(Datei2 & TxtFehlt, 0, "") : aktuell = False
             End If
             If File.Exists(aktverzeichnis & Datei3) Then
                 Dim mustertm As Date = (FileDateTime(musterverzeichnis & Datei3)) ' Standard Veränderungszeit
-                Dim aktiontm As Date = CDate(FileDateTime(aktverzeichnis & Datei3).AddSeconds(5))  ' Veränderungszeit
-                If mustertm > aktiontm Then update = False : PP(Datei3 & DtJok & mustertm.ToString & " > " & aktiontm.ToString, 0, "")
+                Dim aktiontm As Date = FileDateTime(aktverzeichnis & Datei3).AddSeconds(5)  ' Veränderungszeit
+                If mustertm > aktiontm Then aktuell = False : PP(Datei3 & TxtVeraltet & mustertm.ToString & " > " & aktiontm.ToString, 0, "")
             Else
-                PP(Datei3 & Datei, 0, "") : update = False
+                PP(Datei3 & TxtFehlt, 0, "") : aktuell = False
             End If
             If File.Exists(FScmdverzeichnis & Datei4) Then
                 Dim mustertm As Date = (FileDateTime(musterverzeichnis & Datei4)) ' Standard Veränderungszeit
-                Dim aktiontm As Date = CDate(FileDateTime(FScmdverzeichnis & Datei4).AddSeconds(5))  ' Veränderungszeit
-                If mustertm > aktiontm Then update = False : PP(Datei4 & DtJok & mustertm.ToString & " > " & aktiontm.ToString, 0, "")
+                Dim aktiontm As Date = FileDateTime(FScmdverzeichnis & Datei4).AddSeconds(5)  ' Veränderungszeit
+                If mustertm > aktiontm Then aktuell = False : PP(Datei4 & TxtVeraltet & mustertm.ToString & " > " & aktiontm.ToString, 0, "")
             Else
-                PP(Datei4 & Datei, 0, "") : update = False
+                PP(Datei4 & TxtFehlt, 0, "") : aktuell = False
             End If
             ' One missing or outdated file is enough to recopy all five files, overwriting them. A
             ' missing template file makes FileDateTime or CopyFile throw into the Catch below, so
             ' bearbeitet stays False.
-            If Not update Then
+            If Not aktuell Then
 
                 If deutsch Then Kom = "Die Show " & PathShow & " besitzt einen veralteten Player. Er wird automatisch aktualisiert." _
                                Else Kom = "The show " & PathShow & " has an obsolete player. He is automatically updatet."

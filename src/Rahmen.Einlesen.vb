@@ -28,7 +28,7 @@ Partial Friend Class Rahmen
         Dim linie As String = ""
         Try
 
-            Dim i As String
+            Dim art As String
             Dim p As Integer
             Dim t As String
             Dim k As String
@@ -38,7 +38,7 @@ Partial Friend Class Rahmen
             Dim by As Integer
             Dim ssw As Integer
             Dim param As String
-            Dim muster As String
+            Dim nummer As String
             Dim titelpar As String
             Dim menupar As String
             Dim utitelpar As String
@@ -83,7 +83,7 @@ Partial Friend Class Rahmen
                 FileOpen(datei, fname, OpenMode.Input, OpenAccess.Read)
                 While Not EOF(datei)
                     linie = LineInput(datei)
-                    p = CShort(linie.IndexOf("="))
+                    p = linie.IndexOf("=")
                     If p < 0 Or linie.Length < 6 Then Continue While
                     ' The first character of a line is not part of the key. In "&gtitel=...", "="
                     ' sits at index 7, so the key is the six characters from index 1, "gtitel",
@@ -92,7 +92,7 @@ Partial Friend Class Rahmen
                     t = linie.Substring(1, p - 1)
                     v = linie.Substring(p + 1)
                     k = linie.Substring(1, 1)
-                    muster = linie.Substring(2, 3)
+                    nummer = linie.Substring(2, 3)
                     ' Keys may repeat, and the last occurrence wins.
                     If t = "gstart" Then param = v
                     If t = "gtitel" Then titelpar = v
@@ -126,11 +126,11 @@ Partial Friend Class Rahmen
                     End If
                     'nur für alte Versionen
                     If linie.Substring(0, 1) <> "&" Or Not Enthalten(k, "USATFOKCVYZ") _
-                    Or linie.Substring(5, 1) <> "=" Or Not Enthalten(muster, "0123456789") Then Continue While
+                    Or linie.Substring(5, 1) <> "=" Or Not Enthalten(nummer, "0123456789") Then Continue While
                     ' Slide numbers above the number of listed files are ignored, so only rows
                     ' prepared above get written. Number 000 is accepted.
-                    If CShort(muster) > Dateien.Items.Count Then Continue While
-                    zeile = CShort(muster)
+                    If CShort(nummer) > Dateien.Items.Count Then Continue While
+                    zeile = CShort(nummer)
                     Select Case k
                         Case "U"
                             BA(zeile, 2) = v
@@ -142,15 +142,15 @@ Partial Friend Class Rahmen
                         Case "A"
                             BA(zeile, 5) = v
                         Case "O"
-                            i = v.Substring(0, 1)
+                            art = v.Substring(0, 1)
                             ' The padding checks run in order, so for "M" the field-15 check
                             ' already sees any ";1" added for field 10.
-                            If i = "P" Or i = "D" Then If Token(v, 3, ";") = "" Then v = v + ";1"
-                            If i = "M" Then
+                            If art = "P" Or art = "D" Then If Token(v, 3, ";") = "" Then v = v + ";1"
+                            If art = "M" Then
                                 If Token(v, 10, ";") = "" Then v = v + ";1"
                                 If Token(v, 15, ";") = "" Then v = v + ";1"
                             End If
-                            Select Case i
+                            Select Case art
                                 Case "T"
                                     BA(zeile, 6) = v
                                 Case "P"
@@ -216,8 +216,8 @@ Partial Friend Class Rahmen
             PosY1.Text = Token(titelpar, 9, ";") 'Pos y
             ' Fore and back colours are set to the same value, so the box shows only the colour
             ' and not the text.
-            titelcolorvar.ForeColor = ColorTranslator.FromOle(CInt(ColorFlashToVB(titelcolorvar.Text)))
-            titelcolorvar.BackColor = ColorTranslator.FromOle(CInt(ColorFlashToVB(titelcolorvar.Text)))
+            titelcolorvar.ForeColor = ColorTranslator.FromOle(ColorFlashToVB(titelcolorvar.Text))
+            titelcolorvar.BackColor = ColorTranslator.FromOle(ColorFlashToVB(titelcolorvar.Text))
             '========================================================================
             'Menü
             menur = Token(menupar, 1, ";") 'nur für kompatibilität!
@@ -231,8 +231,8 @@ Partial Friend Class Rahmen
             p = CType(Token(menupar, 6, ";"), Integer)
             menufontvar.Text = CStr(menufontvar.Items.Item(p - 1)) 'fontauswahl
             menucolorvar.Text = Token(menupar, 7, ";") 'Color
-            menucolorvar.ForeColor = ColorTranslator.FromOle(CInt(ColorFlashToVB(menucolorvar.Text)))
-            menucolorvar.BackColor = ColorTranslator.FromOle(CInt(ColorFlashToVB(menucolorvar.Text)))
+            menucolorvar.ForeColor = ColorTranslator.FromOle(ColorFlashToVB(menucolorvar.Text))
+            menucolorvar.BackColor = ColorTranslator.FromOle(ColorFlashToVB(menucolorvar.Text))
             '========================================================================
             utitel = Token(utitelpar, 1, ";") 'ausschalten
             p = CType(Token(utitelpar, 2, ";"), Integer)

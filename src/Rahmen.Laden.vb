@@ -211,8 +211,8 @@ Partial Friend Class Rahmen
             m_BildimportLst.Enabled = False
             B_BildimportLst.Enabled = False
             ComboFüllen()
-            MyPath = CStr(MyUserPath())
-            MyName = CStr(Environment.UserName)
+            MyPath = MyUserPath()
+            MyName = Environment.UserName
             ' The rectangle starts right of Zusätze and is 280 wide and as high as Zusätze. It is
             ' moved down by the tab header height (Register height minus page height), then
             ' converted to screen coordinates.

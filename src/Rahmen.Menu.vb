@@ -296,14 +296,13 @@ Partial Friend Class Rahmen
             fe = "Additional Examination of the file names on full fitness for the Internet on"
         End If
         PP(fe, 0, "B")
-        Dim oki As Boolean = False
+        Dim fehler As Boolean = False
         For Each f As String In My.Computer.FileSystem.GetFiles(PathShow & "animations")
             Dim n As String = Path.GetFileName(f).ToLower
             ' An empty result means the name passed. Otherwise erg holds the reason.
             Dim erg As String = FileNameOk(n)
             If erg <> "" Then
-                ' Here oki means at least one name failed.
-                oki = True
+                fehler = True
                 If deutsch Then
                     fe = "Kritischer Dateiname " & n & "   (" & erg & ")"
                 Else
@@ -312,7 +311,7 @@ Partial Friend Class Rahmen
                 PP(fe, 0, "R")
             End If
         Next
-        If oki Then
+        If fehler Then
             If deutsch Then
                 fe = "Prüfung der Dateinamen mit Fehlern abgeschlossen"
             Else
@@ -372,7 +371,7 @@ Partial Friend Class Rahmen
         Bildwechsel()
     End Sub
 
-    Private Sub m_ZusätzeMove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_ZusätzeCopy.Click
+    Private Sub m_ZusätzeCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_ZusätzeCopy.Click
         ' Additions can be taken from exactly one selected picture only.
         If Dateien.SelectedItems.Count <> 1 Then
             If deutsch Then

@@ -51,16 +51,16 @@ Partial Class Rahmen
             Bild.zeigrect8 = False
             Bild.zeigrect9 = False
 
-            Dim w As Integer
+            Dim h As Integer
             Dim fakt As Single
             If hdtv Then
-                ' In widescreen mode w is the height of a 16:9 frame at the box width, e.g. 640
+                ' In widescreen mode h is the height of a 16:9 frame at the box width, e.g. 640
                 ' wide gives 360. Otherwise it is the full client height. Every rect function
-                ' receives w as its height.
-                w = 9 * PBw / 16
+                ' receives h as its height.
+                h = 9 * PBw / 16
                 fakt = 4.5
             Else
-                w = PBh
+                h = PBh
                 fakt = 6
             End If
             ' titel
@@ -71,7 +71,7 @@ Partial Class Rahmen
                     ' Every shown area sets the same vertical offset: the spinner value in
                     ' widescreen mode, 0 otherwise.
                     Bild.vertpos = IIf(hdtv, P_Vpos.Value, 0)
-                    Bild.drawrect5 = TIrect(PBw, w, CInt(PosX1.Value), CInt(PosY1.Value))
+                    Bild.drawrect5 = TIrect(PBw, h, CInt(PosX1.Value), CInt(PosY1.Value))
                 Else
                     Bild.zeigrect5 = False
                 End If
@@ -81,7 +81,7 @@ Partial Class Rahmen
                 If CheckMenu.Checked Then
                     Bild.zeigrect6 = True
                     Bild.vertpos = IIf(hdtv, P_Vpos.Value, 0)
-                    Bild.drawrect6 = MNrect(PBw, w, CInt(PosX2.Value), CInt(PosY2.Value))
+                    Bild.drawrect6 = MNrect(PBw, h, CInt(PosX2.Value), CInt(PosY2.Value))
                 Else
                     Bild.zeigrect6 = False
                 End If
@@ -92,7 +92,7 @@ Partial Class Rahmen
                     ' No Else is needed, because rect 7 was already hidden above.
                     Bild.zeigrect7 = True
                     Bild.vertpos = IIf(hdtv, P_Vpos.Value, 0)
-                    Bild.drawrect7 = UTrect(PBw, w)
+                    Bild.drawrect7 = UTrect(PBw, h)
                 End If
             End If
             ' endanimation
@@ -120,7 +120,7 @@ Partial Class Rahmen
                 If zeigen Then
                     Bild.zeigrect9 = True
                     Bild.vertpos = IIf(hdtv, P_Vpos.Value, 0)
-                    Bild.drawrect9 = EArect(PBw, w, sx, sy)
+                    Bild.drawrect9 = EArect(PBw, h, sx, sy)
                 End If
             End If
             ' pilz 1
@@ -128,22 +128,22 @@ Partial Class Rahmen
                 Dim F1 As Integer = 75 + fakt
                 Dim F2 As Integer = 50
                 Dim breit As Integer = 150
-                Dim hoch As Integer = 100 - 2 * fakt * PBw / w
+                Dim hoch As Integer = 100 - 2 * fakt * PBw / h
                 Bild.zeigrect8 = True
                 Bild.vertpos = IIf(hdtv, P_Vpos.Value, 0)
-                Bild.drawrect8 = PDrect(PBw, w, F1, F2, breit, hoch)
+                Bild.drawrect8 = PDrect(PBw, h, F1, F2, breit, hoch)
             End If
             ' pilz 2
             If BA(bnr, 8) <> "" Then
                 ' Both pilz entries share rect 8. When both are set, this second one is the one
                 ' shown.
                 Dim F1 As Integer = 50
-                Dim F2 As Integer = 75 + fakt * PBw / w
+                Dim F2 As Integer = 75 + fakt * PBw / h
                 Dim breit As Integer = 100 - 2 * fakt
                 Dim hoch As Integer = 150
                 Bild.zeigrect8 = True
                 Bild.vertpos = IIf(hdtv, P_Vpos.Value, 0)
-                Bild.drawrect8 = PDrect(PBw, w, F1, F2, breit, hoch)
+                Bild.drawrect8 = PDrect(PBw, h, F1, F2, breit, hoch)
             End If
             ' Text 1
             If BA(bnr, 9) <> "" Then
@@ -153,46 +153,46 @@ Partial Class Rahmen
                 Dim hoch As Integer = Token(BA(bnr, 9), 6, ";")
                 Bild.zeigrect4 = True
                 Bild.vertpos = IIf(hdtv, P_Vpos.Value, 0)
-                Bild.drawrect4 = MTrect(PBw, w, F1, F2, breit, hoch)
+                Bild.drawrect4 = MTrect(PBw, h, F1, F2, breit, hoch)
             End If
             ' Text 2
             If BA(bnr, 10) <> "" Then
                 ' Text 2 shares rect 4 with Text 1 and replaces it when both are set.
-                Dim fontname As String = Token(BA(bnr, 10), 1, ";")
+                Dim rotvar As String = Token(BA(bnr, 10), 1, ";")
                 ' A skipped entry ("X") sets no area, and the areas after it are still set.
-                If fontname <> "X" Then
-                    Dim F2 As Integer = Token(BA(bnr, 10), 3, ";")
+                If rotvar <> "X" Then
+                    Dim hoch As Integer = Token(BA(bnr, 10), 3, ";")
                     Dim F1 As Integer = Token(BA(bnr, 10), 7, ";")
-                    Dim vers As Integer = Token(BA(bnr, 10), 8, ";")
-                    Dim fstext As String = Token(BA(bnr, 10), 10, ";")
+                    Dim F2 As Integer = Token(BA(bnr, 10), 8, ";")
+                    Dim formvar As String = Token(BA(bnr, 10), 10, ";")
                     Bild.zeigrect4 = True
                     Bild.vertpos = IIf(hdtv, P_Vpos.Value, 0)
-                    Bild.drawrect4 = VIrect(PBw, w, F1, vers, F2, fontname, fstext)
+                    Bild.drawrect4 = VIrect(PBw, h, F1, F2, hoch, rotvar, formvar)
                 End If
             End If
             ' zeitdadatum
             If BA(bnr, 13) <> "" Then
                 Dim ZP1 As Integer = Token(BA(bnr, 13), 2, ";")
                 Dim ZP2 As Integer = Token(BA(bnr, 13), 3, ";")
-                Dim zttext As String = Token(BA(bnr, 13), 1, ";")
-                Dim fontname As String = Token(BA(bnr, 13), 6, ";")
-                Dim fsize As String = Token(BA(bnr, 13), 7, ";")
-                Dim fstil As String = Token(BA(bnr, 13), 8, ";")
+                Dim zgrößevar As String = Token(BA(bnr, 13), 1, ";")
+                Dim rotvar As String = Token(BA(bnr, 13), 6, ";")
+                Dim fontvar As String = Token(BA(bnr, 13), 7, ";")
+                Dim ztitelvar As String = Token(BA(bnr, 13), 8, ";")
                 Bild.zeigrect3 = True
                 Bild.vertpos = IIf(hdtv, P_Vpos.Value, 0)
                 ' setzen des Winkels für schriftrichtung
                 Bild.winkelZT = Token(BA(bnr, 13), 6, ";")
-                Bild.drawrect3 = ZTrect(PBw, w, ZP1, ZP2, zttext, fontname, fsize, fstil)
+                Bild.drawrect3 = ZTrect(PBw, h, ZP1, ZP2, zgrößevar, rotvar, fontvar, ztitelvar)
             End If
             ' Spruch
             If BA(bnr, 11) <> "" Then
                 ' The saying shares rect 3 with the date stamp. It replaces it when both are set
                 ' and resets the text angle to 0.
                 If BA(bnr, 11).Substring(0, 1) <> "X" Then
-                    Dim fontname As String = Token(BA(bnr, 11), 1, ";")
+                    Dim größevar As String = Token(BA(bnr, 11), 1, ";")
                     Dim Sp1 As Integer = Token(BA(bnr, 11), 2, ";")
                     Dim Sp2 As Integer = Token(BA(bnr, 11), 3, ";")
-                    Dim fsize As String = Token(BA(bnr, 11), 6, ";")
+                    Dim fontvar As String = Token(BA(bnr, 11), 6, ";")
                     Dim sprtext As String = ""
                     ' The saying text is fields 11 to 20 joined as lines, and empty fields are
                     ' skipped.
@@ -207,7 +207,7 @@ Partial Class Rahmen
                     Bild.vertpos = IIf(hdtv, P_Vpos.Value, 0)
                     ' setzen des Winkels für schriftrichtung
                     Bild.winkelZT = 0
-                    Bild.drawrect3 = SPrect(PBw, w, Sp1, Sp2, fontname, fsize, sprtext)
+                    Bild.drawrect3 = SPrect(PBw, h, Sp1, Sp2, größevar, fontvar, sprtext)
                 End If
             End If
             ' animation 1 und 2
@@ -226,7 +226,7 @@ Partial Class Rahmen
                     Dim F2 As Integer = Token(BA(bnr, 6), 9, ";")
                     Bild.zeigrect1 = True
                     Bild.vertpos = IIf(hdtv, P_Vpos.Value, 0)
-                    Bild.drawrect1 = TBrect(PBw, w, F1, F2, aspect1, skal1)
+                    Bild.drawrect1 = TBrect(PBw, h, F1, F2, aspect1, skal1)
                 End If
                 ' animation 2 rect
                 Dim antext2 As String = Token(BA(bnr, 6), 10, ";")
@@ -241,7 +241,7 @@ Partial Class Rahmen
                     Dim F2 As Integer = Token(BA(bnr, 6), 17, ";")
                     Bild.zeigrect2 = True
                     Bild.vertpos = IIf(hdtv, P_Vpos.Value, 0)
-                    Bild.drawrect2 = TBrect(PBw, w, F1, F2, aspect2, skal2)
+                    Bild.drawrect2 = TBrect(PBw, h, F1, F2, aspect2, skal2)
                 End If
             End If
             Bild.Invalidate()

@@ -15,7 +15,6 @@ Public Class Zusaetze
 
     Private Sub Aktualisieren()
 
-        Dim Cells(15) As Object
         Dim i, j As Integer
         Dim strings(16) As String
 
@@ -30,8 +29,7 @@ Public Class Zusaetze
                 For j = 0 To 15
                     strings(j) = BA(i, j)
                 Next
-                Cells = strings
-                Grid.Rows.Add(Cells)
+                Grid.Rows.Add(strings)
             Next
 
         Catch ex As Exception
