@@ -818,7 +818,6 @@ Fuellen_jetzt:
                 End Try
 
             End If
-            Application.DoEvents()
         Loop
     End Sub
 

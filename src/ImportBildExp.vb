@@ -709,7 +709,6 @@ gehraus:
                     PP(Kom, 0, "")
                 End Try
             End If
-            Application.DoEvents() 'ermöglicht das Abbrechen im Hintergrund
         End While
         e.Cancel = True
     End Sub
