@@ -1214,11 +1214,9 @@ Fuellen_jetzt:
     ''' and for any index no current cell carries.
     ''' </summary>
     Private Function ZvonI(ByVal i As Integer) As Zelle
-        Dim zname As String
-        zname = Zellname(i)
         If i >= 0 And i <= AnzImg - 1 Then
 
-            Return CType(Ex.Controls(zname), Zelle)
+            Return CType(Ex.Controls(Zellname(i)), Zelle)
         End If
 
         Return Nothing
@@ -1318,7 +1316,7 @@ Fuellen_jetzt:
                 Fortschritt.Refresh()
                 Rahmen.ClearZeileBA(Ende)
                 ' Column 0 of a BA row holds the id, e.g. 41 gives "B041".
-                BA(Ende, 0) = "B" & Ende.ToString(Format000)
+                BA(Ende, 0) = Bildname(Ende)
 
             Next
             If Anz > 0 Then
@@ -1440,7 +1438,7 @@ Fuellen_jetzt:
             Next
             ' Renumbers the ids of all Limit = ZIA + Anz rows, e.g. 13 gives "B013".
             For i = 1 To Limit
-                BA(i, 0) = "B" & i.ToString(Format000)
+                BA(i, 0) = Bildname(i)
             Next
 
             With Rahmen

@@ -1110,7 +1110,7 @@ gehraus:
                 Label2.Text = CStr(I) & "/" & CStr(AZ) & "     " & fname
                 Label2.Refresh()
                 Rahmen.ClearZeileBA(ziel) 'leert die Bildzeile
-                BA(ziel, 0) = "B" & ziel.ToString(Format000)
+                BA(ziel, 0) = Tools.Bildname(ziel)
             Next index
 
             'Rahmen aktualisieren
@@ -1218,7 +1218,7 @@ gehraus:
             ' BA[0,x] überschreiben
             For I = 1 To ZL
                 ' Column 0 holds "B" plus a three-digit number, e.g. "B007".
-                BA(I, 0) = "B" & I.ToString(Format000)
+                BA(I, 0) = Tools.Bildname(I)
             Next
 
             With Rahmen

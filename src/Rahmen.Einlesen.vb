@@ -50,7 +50,7 @@ Partial Friend Class Rahmen
             For b = 0 To 1000
                 ClearZeileBA(b)
                 If b > 0 And b <= by Then
-                    BA(b, 0) = "B" + b.ToString(Format000)
+                    BA(b, 0) = Bildname(b)
                 End If
             Next
             ' These defaults apply to every key missing from the file. A missing file leaves all
